@@ -21,17 +21,6 @@ namespace PCS1121
         internal virtual System.Windows.Forms.TextBox TextBoxAPPROVE_CASEApprvRsp { get; set; }
         internal virtual System.Windows.Forms.TextBox TextBoxDESIGED_DATAAddressChinese { get; set; }
         internal virtual System.Windows.Forms.TextBox TextBoxAPPLY_DATANameOfContact { get; set; }
-        internal virtual System.Windows.Forms.DataGridViewTextBoxColumn PROD_Kind { get; set; }
-        internal virtual System.Windows.Forms.DataGridViewTextBoxColumn REPORT_L { get; set; }
-        internal virtual System.Windows.Forms.DataGridViewTextBoxColumn REPORT_R { get; set; }
-        internal virtual System.Windows.Forms.DataGridViewTextBoxColumn CERT_T { get; set; }
-        internal virtual System.Windows.Forms.DataGridViewTextBoxColumn CERT_N { get; set; }
-        internal virtual System.Windows.Forms.RadioButton RadioButtonAPPLY_Update { get; set; }
-        internal virtual System.Windows.Forms.RadioButton RadioButtonKind1 { get; set; }
-        internal virtual System.Windows.Forms.RadioButton RadioButtonKind10 { get; set; }
-        internal virtual System.Windows.Forms.RadioButton RadioButtonKind5 { get; set; }
-        internal virtual System.Windows.Forms.RadioButton RadioButtonKind7 { get; set; }
-        internal virtual System.Windows.Forms.RadioButton RadioButtonKind2 { get; set; }
         internal virtual System.Windows.Forms.TextBox TextBoxAPPLY_NO { get; set; }
         internal virtual System.Windows.Forms.RadioButton RadioButtonModule6 { get; set; }
         internal virtual System.Windows.Forms.RadioButton RadioButtonModule5 { get; set; }
@@ -39,7 +28,6 @@ namespace PCS1121
         internal virtual System.Windows.Forms.RadioButton RadioButtonModule3 { get; set; }
         internal virtual System.Windows.Forms.RadioButton RadioButtonModule2 { get; set; }
         internal virtual System.Windows.Forms.RadioButton RadioButtonModule1 { get; set; }
-        internal virtual System.Windows.Forms.CheckBox CheckBoxIsKind8 { get; set; }
         internal virtual System.Windows.Forms.ComboBox ComboBoxTO_ORG { get; set; }
         internal virtual System.Windows.Forms.TextBox TextBoxFACTVRE_CODE { get; set; }
         internal virtual System.Windows.Forms.DataGridViewTextBoxColumn CCC_Code { get; set; }
@@ -56,9 +44,6 @@ namespace PCS1121
 
         private ModuleDATA.PRODUCT_DATA myPRODUCT_DATA;
 
-        private string strAPPLY_KIND;
-
-        private bool PrintModule;
         #endregion
         #region "Function"
         /// <summary>

@@ -447,7 +447,7 @@ namespace PCS1121
 		{
 			try
 			{
-				using (var FileSvr = new PCS1121.WebReference.FileSyncWebService())
+				using (var FileSvr = new ZENRANIX.WebReference.FileSyncWebService())
 				{
 					string APVersion = FileSvr.GetScalarQueryVersionByAPName(this.APNAME);
 					if (string.IsNullOrEmpty(APVersion)) return;

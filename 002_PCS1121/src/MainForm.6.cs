@@ -18,7 +18,6 @@ using System.Runtime.CompilerServices;
 
 namespace PCS1121
 {
-    [DesignerGenerated()]
     public partial class MainForm : Form
     {
         private void ReadAPPLY_KIND(object filepath)

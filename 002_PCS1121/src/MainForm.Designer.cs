@@ -388,6 +388,7 @@ namespace PCS1121
 				GroupBoxkind2.Enabled = false;
 				GroupBoxModule.Visible = true;
 				PrintModule = true;
+				BindDataGridViewAttach_File();
 			}
 		}
 

@@ -5,7 +5,6 @@ using Microsoft.VisualBasic.CompilerServices;
 
 namespace PCS1121
 {
-    [DesignerGenerated()]
     public partial class MainForm : Form
     {
 
