@@ -68,7 +68,11 @@ namespace PCS1121
                 return;
             if (!VerifyPROD_KIND())
                 return;
+            if (!VerifyFACTORY_DATA())
+                return;
             if (!VerifyPRODUCT_DATA())
+                return;
+            if (!VerifyCCC_CODE())
                 return;
             if (!VerifySERIAL_DATA())
                 return;

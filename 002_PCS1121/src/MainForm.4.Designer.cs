@@ -20,7 +20,9 @@ namespace PCS1121
 			if (!VerifyDESIGED_DATA()) return;
 			if (!VerifyPostponeRsp()) return;
 			if (!VerifyPROD_KIND()) return;
+			if (!VerifyFACTORY_DATA()) return;
 			if (!VerifyPRODUCT_DATA()) return;
+			if (!VerifyCCC_CODE()) return;
 			if (!VerifySERIAL_DATA()) return;
 			if (!VerifyTRANS_DATA_M()) return;
 			string CheckedImg = PCS1121.My.Resources.Resources.CheckedSymbol;

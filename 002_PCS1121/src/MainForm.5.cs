@@ -332,7 +332,15 @@ namespace PCS1121
             {
                 saveFile = false;
             }
+            else if (!(this.VerifyFACTORY_DATA()))
+            {
+                saveFile = false;
+            }
             else if (!(this.VerifyPRODUCT_DATA()))
+            {
+                saveFile = false;
+            }
+            else if (!(this.VerifyCCC_CODE()))
             {
                 saveFile = false;
             }
@@ -397,6 +405,7 @@ namespace PCS1121
                         WritePROD_KIND(FileName);
                         WriteAGENT_SALE(FileName);
                         WriteAGENT_SERIAL(FileName);
+                        WriteAttach_File(FileName);
                         WriteTO_ORG(FileName);
                     }
 
@@ -460,6 +469,7 @@ namespace PCS1121
                     WritePROD_KIND(FileName);
                     WriteAGENT_SALE(FileName);
                     WriteAGENT_SERIAL(FileName);
+                    WriteAttach_File(FileName);
                     WriteTO_ORG(FileName);
                     MessageBox.Show("存檔成功", "存檔成功: ", MessageBoxButtons.OK, MessageBoxIcon.Information);
                 }
@@ -493,7 +503,11 @@ namespace PCS1121
                 return false;
             else if (!(this.VerifyPROD_KIND()))
                 return false;
+            else if (!(this.VerifyFACTORY_DATA()))
+                return false;
             else if (!(this.VerifyPRODUCT_DATA()))
+                return false;
+            else if (!(this.VerifyCCC_CODE()))
                 return false;
             else if (!(this.VerifySERIAL_DATA()))
                 return false;

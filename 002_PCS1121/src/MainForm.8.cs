@@ -34,12 +34,15 @@ namespace PCS1121
         }
 
         /// <summary>
-        /// Under Mono, a tab page that is added to its tab control a second time, as MainForm_Load
-        /// does with the pages the kind 1 handler has just added, is hidden even when it is the
-        /// selected page; selecting another page and then that one again shows it.
+        /// Mends two Mono differences that MainForm_Load runs into. A tab page that is added to
+        /// its tab control a second time, as Load does with the pages the kind 1 handler has just
+        /// added, is hidden even when it is the selected page: selecting another page and then
+        /// that one again shows it. Setting a MaskedTextBox's Mask, as Load does for the CCC code
+        /// box, puts its TextMaskFormat back to IncludeLiterals: the box keeps its text without them.
         /// </summary>
         private void MainForm_Shown(object sender, EventArgs e)
         {
+            TextBoxCCC_Code.TextMaskFormat = MaskFormat.ExcludePromptAndLiterals;
             int selectedIndex = MainTabControl.SelectedIndex;
             if (MainTabControl.TabCount > 1 && selectedIndex >= 0)
             {

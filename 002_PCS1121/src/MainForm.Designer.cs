@@ -356,6 +356,7 @@ namespace PCS1121
 				ReadPROD_KIND(FilePath);
 				ReadAGENT_SALE(FilePath);
 				ReadAGENT_SERIAL(FilePath);
+				ReadAttach_File(FilePath);
 			}
 		}
 

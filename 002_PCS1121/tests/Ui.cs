@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 
@@ -42,21 +43,40 @@ namespace PCS1121.Tests
         }
 
         /// <summary>
-        /// Runs the action and answers each message box it shows with the next answer (the last
-        /// one again when they run out); returns the texts of the message boxes in order.
+        /// Runs the action and answers each message box with the next DialogResult among the
+        /// answers (the last one again when they run out, OK when there is none) and each file
+        /// dialog with the next path among them ("" cancels). Returns the texts of the message boxes.
         /// </summary>
-        public static List<string> Answer(Action action, params DialogResult[] answers)
+        public static List<string> Answer(Action action, params object[] answers)
         {
             var texts = new List<string>();
+            var results = new Queue<DialogResult>(answers.OfType<DialogResult>());
+            var paths = new Queue<string>(answers.OfType<string>());
+            var last = DialogResult.OK;
             var timer = new Timer { Interval = 50 };
             timer.Tick += (sender, e) =>
             {
                 foreach (Form open in new List<Form>(EnumerateOpenForms()))
                 {
-                    if (open.GetType().Name != "MessageBoxForm" || !open.Visible)
+                    if (!open.Visible)
                         continue;
-                    texts.Add((string)open.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(open));
-                    open.DialogResult = answers.Length == 0 ? DialogResult.OK : answers[Math.Min(texts.Count, answers.Length) - 1];
+                    if (open.GetType().Name == "MessageBoxForm")
+                    {
+                        texts.Add((string)Private(open, "msgbox_text"));
+                        last = results.Count > 0 ? results.Dequeue() : last;
+                        open.DialogResult = last;
+                    }
+                    else if (open.GetType().Name == "DialogForm" && Private(open, "owner") is FileDialog dialog)
+                    {
+                        var path = paths.Count > 0 ? paths.Dequeue() : "";
+                        if (path == "")
+                        {
+                            ((Button)Private(dialog, "cancelButton")).PerformClick();
+                            continue;
+                        }
+                        ((ComboBox)Private(dialog, "fileNameComboBox")).Text = path;
+                        ((Button)Private(dialog, "openSaveButton")).PerformClick();
+                    }
                 }
             };
             timer.Start();
@@ -70,6 +90,17 @@ namespace PCS1121.Tests
                 timer.Stop();
             }
             return texts;
+        }
+
+        private static object Private(object owner, string name)
+        {
+            for (Type type = owner.GetType(); type != null; type = type.BaseType)
+            {
+                var field = type.GetField(name, BindingFlags.NonPublic | BindingFlags.Instance);
+                if (field != null)
+                    return field.GetValue(owner);
+            }
+            return null;
         }
 
         private static IEnumerable<Form> EnumerateOpenForms()
