@@ -370,30 +370,29 @@ namespace PCS1121
 		#region "CCC_CODE"
 		private void ButtonPRODUCT_DATA_CCC_CODEToTop_Click(System.Object sender, System.EventArgs e)
 		{
-			// The editor is reloaded only when the move returns false. A successful move does not
-			// call the reload here.
-			if ((!DataGridViewToTop(DataGridViewCCC_CODE)))
+			// The editor is reloaded only when the move succeeded, as for the factory list.
+			if ((DataGridViewToTop(DataGridViewCCC_CODE)))
 			{
 				DataGridViewCCC_CODEEditeRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_CCC_CODEToPrevious_Click(System.Object sender, System.EventArgs e)
 		{
-			if ((!DataGridViewToPrevious(DataGridViewCCC_CODE)))
+			if ((DataGridViewToPrevious(DataGridViewCCC_CODE)))
 			{
 				DataGridViewCCC_CODEEditeRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_CCC_CODEToNext_Click(System.Object sender, System.EventArgs e)
 		{
-			if ((!DataGridViewToNext(DataGridViewCCC_CODE)))
+			if ((DataGridViewToNext(DataGridViewCCC_CODE)))
 			{
 				DataGridViewCCC_CODEEditeRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_CCC_CODEToBottom_Click(System.Object sender, System.EventArgs e)
 		{
-			if ((!DataGridViewToBottom(DataGridViewCCC_CODE)))
+			if ((DataGridViewToBottom(DataGridViewCCC_CODE)))
 			{
 				DataGridViewCCC_CODEEditeRow();
 			}
@@ -511,28 +510,28 @@ namespace PCS1121
 		#region "PROD_KIND"
 		private void ButtonPRODUCT_DATA_PROD_KINDToTop_Click(System.Object sender, System.EventArgs e)
 		{
-			if ((!DataGridViewToTop(DataGridViewPROD_KIND)))
+			if ((DataGridViewToTop(DataGridViewPROD_KIND)))
 			{
 				DataGridViewtePROD_KINDEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_PROD_KINDToPrevious_Click(System.Object sender, System.EventArgs e)
 		{
-			if ((!DataGridViewToPrevious(DataGridViewPROD_KIND)))
+			if ((DataGridViewToPrevious(DataGridViewPROD_KIND)))
 			{
 				DataGridViewtePROD_KINDEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_PROD_KINDToNext_Click(System.Object sender, System.EventArgs e)
 		{
-			if ((!DataGridViewToNext(DataGridViewPROD_KIND)))
+			if ((DataGridViewToNext(DataGridViewPROD_KIND)))
 			{
 				DataGridViewtePROD_KINDEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_PROD_KINDToBottom_Click(System.Object sender, System.EventArgs e)
 		{
-			if ((!DataGridViewToBottom(DataGridViewPROD_KIND)))
+			if ((DataGridViewToBottom(DataGridViewPROD_KIND)))
 			{
 				DataGridViewtePROD_KINDEditRow();
 			}

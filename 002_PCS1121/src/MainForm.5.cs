@@ -73,29 +73,29 @@ namespace PCS1121
         }
 
         /// <summary>
-        /// The editor is reloaded only when the move helper returns false.
+        /// The editor is reloaded only when the move helper succeeded.
         /// </summary>
         private void ButtonTRANS_DATAToTop_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToTop(this.DataGridViewTRANS_DATA_D))
+            if (this.DataGridViewToTop(this.DataGridViewTRANS_DATA_D))
                 this.DataGridViewteTRANS_DATAEditRow();
         }
 
         private void ButtonTRANS_DATAToPrevious_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToPrevious(this.DataGridViewTRANS_DATA_D))
+            if (this.DataGridViewToPrevious(this.DataGridViewTRANS_DATA_D))
                 this.DataGridViewteTRANS_DATAEditRow();
         }
 
         private void ButtonTRANS_DATAToNext_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToNext(this.DataGridViewTRANS_DATA_D))
+            if (this.DataGridViewToNext(this.DataGridViewTRANS_DATA_D))
                 this.DataGridViewteTRANS_DATAEditRow();
         }
 
         private void ButtonTRANS_DATAToBottom_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToBottom(this.DataGridViewTRANS_DATA_D))
+            if (this.DataGridViewToBottom(this.DataGridViewTRANS_DATA_D))
                 this.DataGridViewteTRANS_DATAEditRow();
         }
 
@@ -184,25 +184,25 @@ namespace PCS1121
 
         private void ButtonAgent_SerialToTop_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToTop(this.DataGridViewAGENT_SERIAL))
+            if (this.DataGridViewToTop(this.DataGridViewAGENT_SERIAL))
                 this.DataGridViewtenAgent_SerialEditRow();
         }
 
         private void ButtonAgent_SerialToPrevious_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToPrevious(this.DataGridViewAGENT_SERIAL))
+            if (this.DataGridViewToPrevious(this.DataGridViewAGENT_SERIAL))
                 this.DataGridViewtenAgent_SerialEditRow();
         }
 
         private void ButtonAgent_SerialToNext_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToNext(this.DataGridViewAGENT_SERIAL))
+            if (this.DataGridViewToNext(this.DataGridViewAGENT_SERIAL))
                 this.DataGridViewtenAgent_SerialEditRow();
         }
 
         private void ButtonAgent_SerialToBottom_Click(object sender, EventArgs e)
         {
-            if (!this.DataGridViewToBottom(this.DataGridViewAGENT_SERIAL))
+            if (this.DataGridViewToBottom(this.DataGridViewAGENT_SERIAL))
                 this.DataGridViewtenAgent_SerialEditRow();
         }
 

@@ -32,14 +32,30 @@ namespace PCS1121.Tests
         /// <summary>Shows the pages that hold the control, then clicks it.</summary>
         public static void Click(Control control)
         {
+            Click(control, () => ((IButtonControl)control).PerformClick());
+        }
+
+        private static void Click(Control control, Action click)
+        {
             for (Control c = control; c != null; c = c.Parent)
             {
                 if (c is TabPage page && page.Parent is TabControl tabs && tabs.TabPages.Contains(page))
                     tabs.SelectedTab = page;
             }
             Pump();
-            ((IButtonControl)control).PerformClick();
+            click();
             Pump();
+        }
+
+        /// <summary>Clicks a row of a grid, as a person picks it.</summary>
+        public static void ClickRow(DataGridView grid, int row)
+        {
+            Click(grid, () =>
+            {
+                grid.CurrentCell = grid.Rows[row].Cells[1];
+                typeof(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic | BindingFlags.Instance)
+                    .Invoke(grid, new object[] { new DataGridViewCellEventArgs(1, row) });
+            });
         }
 
         /// <summary>
