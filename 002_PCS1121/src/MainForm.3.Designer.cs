@@ -503,7 +503,7 @@ namespace PCS1121
             }
             string basedir;
             basedir = My.MyProject.Computer.FileSystem.GetTempFileName();
-            basedir = basedir.Substring(0, basedir.LastIndexOf(@"\"));
+            basedir = System.IO.Path.GetDirectoryName(basedir);
             try
             {
                 if (System.IO.File.Exists(basedir + @"\驗證登錄申請書.doc"))

@@ -166,7 +166,7 @@ namespace PCS1121
 
 			// 模擬把附件列印出來
 			string path = My.MyProject.Computer.FileSystem.GetTempFileName();
-			path = path.Substring(0, path.LastIndexOf("\\"));
+			path = System.IO.Path.GetDirectoryName(path);
 			try
 			{
 				// Start 三、申請商品驗證登錄應檢附文件
