@@ -680,6 +680,7 @@ namespace PCS1121
             this.開啟ToolStripMenuItem.Name = "開啟ToolStripMenuItem";
             this.開啟ToolStripMenuItem.Text = "開啟(&O)";
             this.開啟ToolStripMenuItem.Click += new System.EventHandler(this.開啟ToolStripMenuItem_Click);
+            this.開啟ToolStripMenuItem.Click += new System.EventHandler(this.Attach_FileCountChanged);
             // 
             // 關閉檔案ToolStripMenuItem
             // 
@@ -1146,6 +1147,7 @@ namespace PCS1121
             this.Attach_FileAdd.TabIndex = 17;
             this.Attach_FileAdd.Text = "選擇檔案";
             this.Attach_FileAdd.Click += new System.EventHandler(this.Attach_FileAdd_Click);
+            this.Attach_FileAdd.Click += new System.EventHandler(this.Attach_FileCountChanged);
             // 
             // lbEditRowIndex
             // 
@@ -1174,6 +1176,7 @@ namespace PCS1121
             this.DataGridViewAttach_FileD.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize;
             this.DataGridViewAttach_FileD.TabIndex = 19;
             this.DataGridViewAttach_FileD.CellClick += new System.Windows.Forms.DataGridViewCellEventHandler(this.DataGridViewAttach_FileD_CellClick);
+            this.DataGridViewAttach_FileD.CellClick += new System.Windows.Forms.DataGridViewCellEventHandler(this.Attach_FileCountChanged);
             this.DataGridViewAttach_FileD.DataBindingComplete += new System.Windows.Forms.DataGridViewBindingCompleteEventHandler(this.DataGridViewAttach_FileD_DataBindingComplete);
             // 
             // DeleteFile

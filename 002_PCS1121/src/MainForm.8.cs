@@ -51,6 +51,16 @@ namespace PCS1121
             }
         }
 
+        /// <summary>
+        /// Windows' DataGridView raises DataBindingComplete again when a bound row changes, which
+        /// colours the file counts; Mono's raises it only when its data source is set. So the
+        /// counts are coloured again after a file is picked or removed and after a file is opened.
+        /// </summary>
+        private void Attach_FileCountChanged(object sender, EventArgs e)
+        {
+            DataGridViewAttach_FileM_DataBindingComplete(DataGridViewAttach_FileM, null);
+        }
+
         #region "POSTPONE_CASE"
         private void ReadPOSTPONE_CASE(string filepath)
         {

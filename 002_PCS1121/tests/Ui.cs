@@ -48,13 +48,13 @@ namespace PCS1121.Tests
         }
 
         /// <summary>Clicks a row of a grid, as a person picks it.</summary>
-        public static void ClickRow(DataGridView grid, int row)
+        public static void ClickRow(DataGridView grid, int row, int column = 1)
         {
             Click(grid, () =>
             {
-                grid.CurrentCell = grid.Rows[row].Cells[1];
+                grid.CurrentCell = grid.Rows[row].Cells[column];
                 typeof(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic | BindingFlags.Instance)
-                    .Invoke(grid, new object[] { new DataGridViewCellEventArgs(1, row) });
+                    .Invoke(grid, new object[] { new DataGridViewCellEventArgs(column, row) });
             });
         }
 
