@@ -34,5 +34,29 @@ namespace PCS1121.Tests
                 Assert.Equal(Color.White, form.DataGridViewAttach_FileM.Rows[2].Cells["FileCount"].Style.BackColor);
             }
         }
+
+        [Fact]
+        public void TheDocumentsFollowTheCccCodesAndProductKindsOfTheKind()
+        {
+            using (var form = Ui.Start())
+            {
+                form.TextBoxCCC_Code.Text = "84713000001";
+                Ui.Click(form.ButtonPRODUCT_DATA_CCC_CODEDoAdd);
+                Filling.ChooseKind(form, 2);
+                var documents = form.DataGridViewAttach_FileM.Rows.Cast<DataGridViewRow>().Select(r => (string)r.Cells["Doc_Kind_Name"].Value).ToList();
+                Assert.Contains("電磁相容測試報告", documents);
+                Assert.Contains("系列型號差異說明", documents);
+
+                form.CheckBoxIsKind8.Checked = true;
+                form.ComboBoxPROD_Kind.SelectedValue = "03";
+                Ui.Click(form.ButtonPRODUCT_DATA_PROD_KINDDoAdd);
+                form.MainTabControl.SelectedIndex = 0;
+                form.CheckBoxIsKind8.Checked = false;
+                form.CheckBoxIsKind8.Checked = true;
+                documents = form.DataGridViewAttach_FileM.Rows.Cast<DataGridViewRow>().Select(r => (string)r.Cells["Doc_Kind_Name"].Value).ToList();
+                Assert.Contains("家用電器安全測試報告", documents);
+                Assert.DoesNotContain("電磁相容測試報告", documents);
+            }
+        }
     }
 }

@@ -73,6 +73,39 @@ namespace PCS1121.Tests
         }
 
         [Fact]
+        public void ApplicantBoxesCheckTheirFormat()
+        {
+            var leave = typeof(Control).GetMethod("OnLeave", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
+            using (var form = Ui.Start())
+            {
+                form.TextBoxAPPLY_DATAEmail.Text = "contact@";
+                Assert.Equal(new[] { "Email輸入格式有誤" }, Ui.Answer(() => leave.Invoke(form.TextBoxAPPLY_DATAEmail, new object[] { System.EventArgs.Empty })));
+                form.TextBoxAPPLY_DATAEmail.Text = "contact@example.com";
+                Assert.Empty(Ui.Answer(() => leave.Invoke(form.TextBoxAPPLY_DATAEmail, new object[] { System.EventArgs.Empty })));
+
+                Filling.ChooseKind(form, 9);
+                form.TextBoxAPPLY_NO.Text = "v12345";
+                Assert.Equal("V12345", form.TextBoxAPPLY_NO.Text);
+                Assert.Equal(new[] { "輸入格是錯誤，請輸入英文或數字!!" }, Ui.Answer(() => leave.Invoke(form.TextBoxAPPLY_NO, new object[] { System.EventArgs.Empty })));
+            }
+        }
+
+        [Fact]
+        public void TheLicenseeNumberIsACompanyNumberOrAValidIdNumber()
+        {
+            using (var form = Ui.Start())
+            {
+                Filling.Fill(form, 4);
+                form.TextBoxDESIGED_DATACompanyUID.Text = "A123456788";
+                Assert.Equal(new[] { "被授權人資料:統一編號格式有誤" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), ""));
+                form.TextBoxDESIGED_DATACompanyUID.Text = "A123456789";
+                Assert.Equal(new[] { "存檔成功" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), ""));
+                form.TextBoxAPPLY_DATACompanyID.Text = "B12345678X";
+                Assert.Equal(new[] { "申請人項目:統一編號格式有誤" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), ""));
+            }
+        }
+
+        [Fact]
         public void AboutOpensTheAboutBox()
         {
             using (var form = Ui.Start())
