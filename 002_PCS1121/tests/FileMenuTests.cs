@@ -100,7 +100,7 @@ namespace PCS1121.Tests
         }
 
         [Fact]
-        public void CloseAsksToSaveAndNoEmptiesTheFormAsNewDoes()
+        public void CloseAsksToSaveAndNoEmptiesTheFormAsNewDoesAndExitEnds()
         {
             using (var form = Ui.Start())
             {
@@ -115,6 +115,9 @@ namespace PCS1121.Tests
                 form.開啟新檔ToolStripMenuItem.PerformClick();
                 Assert.Equal("", form.TextBoxPRODUCT_DATACName.Text);
                 Assert.Equal(0, form.DataGridViewCCC_CODE.Rows.Count);
+
+                form.結束ToolStripMenuItem.PerformClick();
+                Assert.True(form.IsDisposed);
             }
         }
     }
