@@ -9,6 +9,12 @@ namespace PCS1121.Tests
     /// <summary>Drives the real form as a person would: shows it, clicks, and answers the message boxes.</summary>
     internal static class Ui
     {
+        static Ui()
+        {
+            // An exception in an event handler fails the test instead of opening a dialog nobody answers.
+            System.Windows.Forms.Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException);
+        }
+
         public static MainForm Start()
         {
             var form = new MainForm();
