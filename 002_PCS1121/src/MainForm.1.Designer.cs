@@ -646,6 +646,8 @@ namespace PCS1121
             ((System.ComponentModel.ISupportInitialize)(this.DataGridViewTRANS_DATA_D)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.DataGridViewCASECHANGE_DATA)).BeginInit();
             ((System.ComponentModel.ISupportInitialize)(this.DataGridViewAGENT_SERIAL)).BeginInit();
+            this.TBFPDBDataSet = new PCS1121.TBFPDBDataSet();
+            ((System.ComponentModel.ISupportInitialize)(this.TBFPDBDataSet)).BeginInit();
             this.SuspendLayout();
             // 
             // MenuStrip1
@@ -4125,6 +4127,7 @@ namespace PCS1121
             this.MainTabControl.ResumeLayout(false);
             this.MenuStrip1.ResumeLayout(false);
             this.MenuStrip1.PerformLayout();
+            ((System.ComponentModel.ISupportInitialize)(this.TBFPDBDataSet)).EndInit();
             this.ResumeLayout(false);
             this.PerformLayout();
         }
