@@ -66,9 +66,7 @@ namespace PCS1121
         {
             if (!strAPPLY_KIND.Equals("3"))
                 return;
-            var rtnval = new StringBuilder(1024);
-            INIFileHelper.GetPrivateProfileString("POSTPONE_CASE", "POSTPONERSP", "", rtnval, 1024, filepath);
-            TextBoxPostponeRsp.Text = rtnval.ToString();
+            TextBoxPostponeRsp.Text = ReadKey("POSTPONE_CASE", "POSTPONERSP", filepath);
         }
 
         private void WritePOSTPONE_CASE(string filepath)

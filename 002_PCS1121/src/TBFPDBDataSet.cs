@@ -26,12 +26,21 @@ namespace PCS1121
         public vig_VPCProductDataTable vig_VPCProduct => (vig_VPCProductDataTable)Tables["vig_VPCProduct"];
         public File_SettingDataTable File_Setting => (File_SettingDataTable)Tables["File_Setting"];
 
-        /// <summary>The code database, read from TBFPDB.xml beside the program.</summary>
+        private static TBFPDBDataSet database;
+
+        /// <summary>
+        /// The code database, read once from TBFPDB.xml beside the program; the adapters hand out
+        /// copies of its rows, so it is never changed.
+        /// </summary>
         public static TBFPDBDataSet Load()
         {
-            var dataSet = new TBFPDBDataSet();
-            dataSet.ReadXml(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TBFPDB.xml"), XmlReadMode.IgnoreSchema);
-            return dataSet;
+            if (database == null)
+            {
+                var dataSet = new TBFPDBDataSet();
+                dataSet.ReadXml(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TBFPDB.xml"), XmlReadMode.IgnoreSchema);
+                database = dataSet;
+            }
+            return database;
         }
 
         /// <summary>Codes by kind: Code_Kind, Code_Id, Code_Name (Chinese), Code_EName (English).</summary>
