@@ -769,6 +769,7 @@ namespace PCS1121
             this.MainTabControl.SelectedIndex = 0;
             this.MainTabControl.TabIndex = 0;
             this.MainTabControl.MouseClick += new System.Windows.Forms.MouseEventHandler(this.MainTabControl_MouseClick);
+            this.MainTabControl.ControlRemoved += new System.Windows.Forms.ControlEventHandler(this.MainTabControl_ControlRemoved);
             // 
             // TabPageAPPLY_KIND
             // 

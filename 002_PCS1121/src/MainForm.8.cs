@@ -52,6 +52,36 @@ namespace PCS1121
         }
 
         /// <summary>
+        /// Mono difference: when the page that holds the form's active control is removed, as the
+        /// kind handlers and File > Open do with TabPages.Clear(), Mono moves the focus into the
+        /// tab control while its pages are half cleared, and its TabControl reads a page that is
+        /// gone. The focus waits on the menu instead, and comes back once the pages are in place.
+        /// </summary>
+        private void MainTabControl_ControlRemoved(object sender, ControlEventArgs e)
+        {
+            if (e.Control.Contains(ActiveControl))
+            {
+                Control focused = ActiveControl;
+                ActiveControl = MenuStrip1;
+                BeginInvoke(new Action(() => (focused.CanFocus ? focused : MainTabControl).Focus()));
+            }
+        }
+
+        /// <summary>
+        /// Mono difference: an arrow key moves the focus among the form's own children, not among
+        /// the focused radio button's neighbours, and checks nothing. As on Windows, it moves to
+        /// the neighbour in the same group, and a radio button it reaches is checked.
+        /// </summary>
+        protected override bool ProcessDialogKey(Keys keyData)
+        {
+            if (!(ActiveControl is RadioButton radio) || keyData < Keys.Left || keyData > Keys.Down)
+                return base.ProcessDialogKey(keyData);
+            if (radio.Parent.SelectNextControl(radio, keyData == Keys.Right || keyData == Keys.Down, false, false, true) && ActiveControl is RadioButton next)
+                next.Checked = true;
+            return true;
+        }
+
+        /// <summary>
         /// Windows' DataGridView raises DataBindingComplete again when a bound row changes, which
         /// colours the file counts; Mono's raises it only when its data source is set. So the
         /// counts are coloured again after a file is picked or removed and after a file is opened.

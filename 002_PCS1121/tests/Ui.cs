@@ -41,7 +41,7 @@ namespace PCS1121.Tests
             Click(control, () => ((IButtonControl)control).PerformClick());
         }
 
-        private static void Click(Control control, Action click)
+        public static void Click(Control control, Action click)
         {
             for (Control c = control; c != null; c = c.Parent)
             {
