@@ -87,10 +87,11 @@ namespace PCS1121
             ComboBoxFACTORY_DATA_FACTORY_S1.SelectedIndex = -1;
 
             // Builds the option list in memory rather than from the database. The value column is
-            // Int32, so SelectedValue is an int such as 3, 4 or 6, not a string.
+            // String, so SelectedValue is a string such as "3", "4" or "6", as the mode text box
+            // and the factory's FACTORY_M hold it.
             var MTable = new System.Data.DataTable();
             MTable.Columns.Add(new System.Data.DataColumn("text", Type.GetType("System.String")));
-            MTable.Columns.Add(new System.Data.DataColumn("value", Type.GetType("System.Int32")));
+            MTable.Columns.Add(new System.Data.DataColumn("value", Type.GetType("System.String")));
             MTable.Rows.Add(MTable.NewRow());
             MTable.Rows.Add(MTable.NewRow());
             MTable.Rows.Add(MTable.NewRow());
