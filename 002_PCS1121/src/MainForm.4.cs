@@ -186,13 +186,6 @@ namespace PCS1121
 				TextBoxFACTORY_DATA_FACTORY_O1.Text = Conversions.ToString(drFACTORY_DATA["FACTORY_O"]);
 			}
 
-			// FACTORY_L is loaded after FACTORY_O. When both are set, the issuer combo and text
-			// box end up holding FACTORY_L.
-			if (drFACTORY_DATA["FACTORY_L"].Equals(DBNull.Value) == false)
-			{
-				ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue = drFACTORY_DATA["FACTORY_L"];
-				TextBoxFACTORY_DATA_FACTORY_O1.Text = Conversions.ToString(drFACTORY_DATA["FACTORY_L"]);
-			}
 			if (drFACTORY_DATA["FACTORY_D"].Equals(DBNull.Value) == false)
 			{
 				ComboBoxFACTORY_DATA_FACTORY_D1.SelectedValue = drFACTORY_DATA["FACTORY_D"];

@@ -162,6 +162,8 @@ namespace PCS1121
                     new_row["FACTORY_C"] = rtnval.ToString();
                     temp_int = INIFileHelper.GetPrivateProfileString("FACTORY_DATA", "FACTORY_D" + i.ToString(), "", rtnval, 1024, filepath);
                     new_row["FACTORY_D"] = rtnval.ToString();
+                    temp_int = INIFileHelper.GetPrivateProfileString("FACTORY_DATA", "FACTORY_S" + i.ToString(), "", rtnval, 1024, filepath);
+                    new_row["FACTORY_S"] = rtnval.ToString();
                     temp_int = INIFileHelper.GetPrivateProfileString("FACTORY_DATA", "FACTORY_M" + i.ToString(), "", rtnval, 1024, filepath);
                     new_row["FACTORY_M"] = rtnval.ToString();
                     myFACTORY_DATA.FACTORY_DATATable.Rows.Add(new_row);
@@ -197,6 +199,7 @@ namespace PCS1121
                     retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_L" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_L"])), filepath);
                     retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_C" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_C"])), filepath);
                     retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_D" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_D"])), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_S" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_S"])), filepath);
                     retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_M" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_M"])), filepath);
                     idx = idx + 1;
                 }

@@ -62,5 +62,39 @@ namespace PCS1121.Tests
                 Assert.Equal(new[] { "4", "6" }, Column(form, "FACTORY_M"));
             }
         }
+
+        [Fact]
+        public void AFactoryShownInTheEditorKeepsItsBodyAndTheBodyCountryIsSaved()
+        {
+            string path = Filling.TempFile("bodies.pcs");
+            using (var form = Ui.Start())
+            {
+                Filling.Fill(form, 1);
+                Ui.Click(form.ButtonFACTORY_DATADoDeleteAll);
+                form.RadioButtonModule3.Checked = true;
+                FillFactory(form, "台灣工廠", "TW", "TW-SGS");
+                Assert.Empty(Ui.Answer(() => Ui.Click(form.ButtonFACTORY_DATADoAdd)));
+                FillFactory(form, "日本工廠", "JP", "JP-JQA");
+                Assert.Empty(Ui.Answer(() => Ui.Click(form.ButtonFACTORY_DATADoAdd)));
+                var rows = Column(form, "FACTORY_O").Zip(Column(form, "FACTORY_S"), (body, country) => body + "/" + country).ToArray();
+                Assert.Equal(new[] { "TW-SGS/TW", "JP-JQA/JP" }, rows);
+                for (int row = 0; row < 2; row++)
+                {
+                    Ui.ClickRow(form.DataGridViewFACTORY_DATA, row);
+                    Assert.Equal(rows[row], form.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue + "/" + form.TextBoxFACTORY_DATA_FACTORY_S1.Text);
+                    Assert.Equal(form.TextBoxFACTORY_DATA_FACTORY_O1.Text, form.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue);
+                    Assert.Empty(Ui.Answer(() => Ui.Click(form.ButtonFACTORY_DATADoUpdate)));
+                }
+                Assert.Equal(rows, Column(form, "FACTORY_O").Zip(Column(form, "FACTORY_S"), (body, country) => body + "/" + country));
+                Assert.Equal(new[] { "存檔成功" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), path, DialogResult.OK));
+            }
+            using (var form = Ui.Start())
+            {
+                Ui.Answer(() => form.開啟ToolStripMenuItem.PerformClick(), path);
+                Assert.Equal(new[] { "TW", "JP" }, Column(form, "FACTORY_S"));
+                form.TextBoxAPPLY_DATANameEnglish.Text = "";
+                Assert.Equal(new[] { "申請人項目:公司或營業所名稱(英)必填" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), path));
+            }
+        }
     }
 }
