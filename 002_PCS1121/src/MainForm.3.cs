@@ -359,6 +359,9 @@ namespace PCS1121
                 RadioButtonKind3.Enabled = true;
                 RadioButtonKind4.Enabled = true;
                 RadioButtonKind5.Enabled = true;
+                // Leaving the special case gives back kind 1, or kind 2 in update mode.
+                if (strAPPLY_KIND.Equals("8") || strAPPLY_KIND.Equals("9"))
+                    strAPPLY_KIND = RadioButtonAPPLY_Update.Checked ? "2" : "1";
                 // Leaving the special case restores the "CI" prefix, but only over an empty number
                 // or the bare "V".
                 if (string.IsNullOrEmpty(TextBoxAPPLY_NO.Text) | Operators.CompareString(TextBoxAPPLY_NO.Text, "V", false) == 0)

@@ -73,6 +73,25 @@ namespace PCS1121.Tests
         }
 
         [Fact]
+        public void UntickingTheSpecialCaseGivesBackKindOneOrTwo()
+        {
+            using (var form = Ui.Start())
+            {
+                form.RadioButtonAPPLY_Update.Checked = true;
+                form.CheckBoxIsKind8.Checked = true;
+                form.CheckBoxIsKind8.Checked = false;
+                Assert.Equal("2", Ui.Field<string>(form, "strAPPLY_KIND"));
+                form.RadioButtonKind1.Checked = true;
+                form.CheckBoxIsKind8.Checked = true;
+                form.CheckBoxIsKind8.Checked = false;
+                Assert.Equal("1", Ui.Field<string>(form, "strAPPLY_KIND"));
+                Assert.Equal("商品照片", form.DataGridViewAttach_FileM.Rows[3].Cells["Doc_Kind_Name"].Value);
+                Filling.Fill(form, 1);
+                Assert.Equal(new[] { "存檔成功" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), Filling.TempFile("unticked.pcs")));
+            }
+        }
+
+        [Fact]
         public void ApplicantBoxesCheckTheirFormat()
         {
             var leave = typeof(Control).GetMethod("OnLeave", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
