@@ -180,6 +180,23 @@ namespace PCS1121
 			if (drFACTORY_DATA["FACTORY_C"].Equals(DBNull.Value) == false)
 				MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text = Conversions.ToString(drFACTORY_DATA["FACTORY_C"]);
 
+			// The mode comes before the body: choosing a mode reloads the body list and empties it.
+			if (drFACTORY_DATA["FACTORY_M"].Equals(DBNull.Value) == false)
+			{
+				// If the stored mode value can't be applied to the combo, the catch clears both
+				// the mode combo and its text box instead of failing the row load.
+				try
+				{
+					ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue = drFACTORY_DATA["FACTORY_M"];
+					TextBoxFACTORY_DATA_FACTORY_M1.Text = Conversions.ToString(drFACTORY_DATA["FACTORY_M"]);
+				}
+				catch
+				{
+					ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue = -1;
+					TextBoxFACTORY_DATA_FACTORY_M1.Text = "";
+				}
+
+			}
 			if (drFACTORY_DATA["FACTORY_O"].Equals(DBNull.Value) == false)
 			{
 				ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue = drFACTORY_DATA["FACTORY_O"];
@@ -196,22 +213,6 @@ namespace PCS1121
 			{
 				ComboBoxFACTORY_DATA_FACTORY_S1.SelectedValue = drFACTORY_DATA["FACTORY_S"];
 				TextBoxFACTORY_DATA_FACTORY_S1.Text = Conversions.ToString(drFACTORY_DATA["FACTORY_S"]);
-			}
-			if (drFACTORY_DATA["FACTORY_M"].Equals(DBNull.Value) == false)
-			{
-				// If the stored mode value can't be applied to the combo, the catch clears both
-				// the mode combo and its text box instead of failing the row load.
-				try
-				{
-					ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue = drFACTORY_DATA["FACTORY_M"];
-					TextBoxFACTORY_DATA_FACTORY_M1.Text = Conversions.ToString(drFACTORY_DATA["FACTORY_M"]);
-				}
-				catch
-				{
-					ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue = -1;
-					TextBoxFACTORY_DATA_FACTORY_M1.Text = "";
-				}
-
 			}
 			// These four columns are converted without a DBNull check.
 			TextBoxFACTORY_DATA_FACTORY_N1.Text = Conversions.ToString(drFACTORY_DATA["FACTORY_N"]);

@@ -56,6 +56,9 @@ namespace PCS1121.Tests
                 Assert.Equal("模式二加七", form.ComboBoxFACTORY_DATA_FACTORY_M1.Text);
                 Ui.ClickRow(form.DataGridViewFACTORY_DATA, 0);
                 Assert.Equal("模式二加四", form.ComboBoxFACTORY_DATA_FACTORY_M1.Text);
+                Assert.Equal("TW-SGS", form.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue);
+                Assert.Empty(Ui.Answer(() => Ui.Click(form.ButtonFACTORY_DATADoUpdate)));
+                Ui.ClickRow(form.DataGridViewFACTORY_DATA, 0);
                 form.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedIndex = 1;
                 form.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue = "TW-SGS";
                 Assert.Empty(Ui.Answer(() => Ui.Click(form.ButtonFACTORY_DATADoUpdate)));
