@@ -259,29 +259,29 @@ namespace PCS1121
 
 		private void MaskedTextBoxFACTORY_DATA_FACTORY_C1_TextChanged(System.Object sender, EventArgs e)
 		{
-			if (this.MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text.Length == 7)
+			if (this.MaskedTextBoxFACTORY_DATA_FACTORY_C1.MaskCompleted)
 				this.DateTimePickerFACTORY_DATA_FACTORY_C1.Value = ROCStringToDate(this.MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text);
 		}
 
 		private void MaskedTextBoxCERT_D_TextChanged(System.Object sender, EventArgs e)
 		{
-			if (this.MaskedTextBoxCERT_D.Text.Length == 7) this.DateTimePickerCERT_D.Value = ROCStringToDate(this.MaskedTextBoxCERT_D.Text);
+			if (this.MaskedTextBoxCERT_D.MaskCompleted) this.DateTimePickerCERT_D.Value = ROCStringToDate(this.MaskedTextBoxCERT_D.Text);
 		}
 
 		private void MaskedTextBoxCERT_E_TextChanged(System.Object sender, EventArgs e)
 		{
-			if (this.MaskedTextBoxCERT_E.Text.Length == 7) this.DateTimePickerCERT_E.Value = ROCStringToDate(this.MaskedTextBoxCERT_E.Text);
+			if (this.MaskedTextBoxCERT_E.MaskCompleted) this.DateTimePickerCERT_E.Value = ROCStringToDate(this.MaskedTextBoxCERT_E.Text);
 		}
 
 		private void MaskedTextBoxDESIGED_DATACertDate_TextChanged(System.Object sender, EventArgs e)
 		{
-			if (this.MaskedTextBoxDESIGED_DATACertDate.Text.Length == 7)
+			if (this.MaskedTextBoxDESIGED_DATACertDate.MaskCompleted)
 				this.DateTimePickerDESIGED_DATACertDate.Value = ROCStringToDate(this.MaskedTextBoxDESIGED_DATACertDate.Text);
 		}
 
 		private void MaskedTextBoxAGENT_SALEAgent_Date_TextChanged(System.Object sender, EventArgs e)
 		{
-			if (this.MaskedTextBoxAGENT_SALEAgent_Date.Text.Length == 7)
+			if (this.MaskedTextBoxAGENT_SALEAgent_Date.MaskCompleted)
 				this.DateTimePickerAGENT_SALEAgent_Date.Value = ROCStringToDate(this.MaskedTextBoxAGENT_SALEAgent_Date.Text);
 		}
 

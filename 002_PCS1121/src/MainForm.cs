@@ -480,8 +480,8 @@ namespace PCS1121
         internal virtual SaveFileDialog SaveFileDialog1 { get; set; }
 
         /// <summary>
-        /// MaskedTextBox raises TextChanged as the mask is applied and edited, so the handler can
-        /// see text that still has prompt characters in it, not only a complete value.
+        /// MaskedTextBox raises TextChanged as the mask is applied and edited; under Mono the text
+        /// still has its prompt characters then, so the handler takes a date once the mask is completed.
         /// </summary>
         private MaskedTextBox _MaskedTextBoxFACTORY_DATA_FACTORY_C1;
         internal virtual MaskedTextBox MaskedTextBoxFACTORY_DATA_FACTORY_C1
@@ -509,8 +509,8 @@ namespace PCS1121
         }
 
         /// <summary>
-        /// Certificate expiry entry uses a mask; its handler runs on every change, so any parse of
-        /// the text there has to cope with a partly filled mask.
+        /// Certificate expiry entry uses a mask; its handler runs on every change, so it parses the
+        /// text only once the mask is completed.
         /// </summary>
         private MaskedTextBox _MaskedTextBoxCERT_E;
         internal virtual MaskedTextBox MaskedTextBoxCERT_E

@@ -67,6 +67,25 @@ namespace PCS1121.Tests
         }
 
         [Fact]
+        public void ADateTypedIntoTheValidityBoxMovesThePickerOnceWholeAndIsWhatTheRowKeeps()
+        {
+            using (var form = Ui.Start())
+            {
+                form.RadioButtonModule3.Checked = true;
+                FillFactory(form, "台灣工廠", "TW", "TW-SGS");
+                form.MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text = "";
+                string typed = (DateTime.Now.Year - 1911 + 1).ToString("000") + "0301";
+                Ui.Type(form.MaskedTextBoxFACTORY_DATA_FACTORY_C1, typed.Substring(0, 6));
+                Assert.Equal(new DateTime(DateTime.Now.Year + 2, 12, 31), form.DateTimePickerFACTORY_DATA_FACTORY_C1.Value);
+                Ui.Type(form.MaskedTextBoxFACTORY_DATA_FACTORY_C1, typed.Substring(6));
+                Assert.Equal(new DateTime(DateTime.Now.Year + 1, 3, 1), form.DateTimePickerFACTORY_DATA_FACTORY_C1.Value);
+                Assert.Equal(typed, form.MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text);
+                Assert.Empty(Ui.Answer(() => Ui.Click(form.ButtonFACTORY_DATADoAdd)));
+                Assert.Equal(new[] { typed }, Column(form, "FACTORY_C"));
+            }
+        }
+
+        [Fact]
         public void AFactoryShownInTheEditorKeepsItsBodyAndTheBodyCountryIsSaved()
         {
             string path = Filling.TempFile("bodies.pcs");

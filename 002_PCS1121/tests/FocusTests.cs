@@ -54,13 +54,9 @@ namespace PCS1121.Tests
         /// <summary>Sends the control the mouse messages of a click, through Mono's own message path.</summary>
         private static void ClickWithTheMouse(Control control)
         {
-            var assembly = typeof(Control).Assembly;
-            var message = assembly.GetType("System.Windows.Forms.Msg");
-            var send = assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("SendMessage", BindingFlags.NonPublic | BindingFlags.Static,
-                null, new[] { typeof(IntPtr), message, typeof(IntPtr), typeof(IntPtr) }, null);
             var at = (IntPtr)((control.Height / 2) << 16 | 3);
-            send.Invoke(null, new object[] { control.Handle, Enum.ToObject(message, 0x0201), (IntPtr)1, at });
-            send.Invoke(null, new object[] { control.Handle, Enum.ToObject(message, 0x0202), IntPtr.Zero, at });
+            Ui.Send(control, 0x0201, (IntPtr)1, at);
+            Ui.Send(control, 0x0202, IntPtr.Zero, at);
         }
 
         [Fact]

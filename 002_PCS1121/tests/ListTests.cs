@@ -151,7 +151,7 @@ namespace PCS1121.Tests
                 Assert.Equal("2", form.ComboBoxCERT_T.SelectedValue);
                 Assert.Equal(new[] { "證書號碼必填" }, Ui.Answer(() => Ui.Click(form.ButtonCERT_DATADoAdd)));
                 form.TextBoxCERT_N.Text = "N-1";
-                form.MaskedTextBoxCERT_D.Text = "1130229";
+                Ui.Type(form.MaskedTextBoxCERT_D, "1130229");
                 Assert.Equal(new DateTime(2024, 2, 29), form.DateTimePickerCERT_D.Value.Date);
                 form.DateTimePickerCERT_E.Value = new DateTime(2027, 12, 31);
                 Assert.Equal("1161231", form.MaskedTextBoxCERT_E.Text);

@@ -53,6 +53,26 @@ namespace PCS1121.Tests
             Pump();
         }
 
+        /// <summary>Types the text into the control as the keyboard does, one WM_CHAR message a key, giving it the focus first.</summary>
+        public static void Type(Control control, string text)
+        {
+            if (!control.Focused)
+                Click(control, () => control.Focus());
+            foreach (char key in text)
+                Send(control, 0x0102, (IntPtr)key, IntPtr.Zero);
+            Pump();
+        }
+
+        /// <summary>Sends the control a window message through Mono's own message path.</summary>
+        public static void Send(Control control, int message, IntPtr wParam, IntPtr lParam)
+        {
+            var assembly = typeof(Control).Assembly;
+            var type = assembly.GetType("System.Windows.Forms.Msg");
+            assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("SendMessage", BindingFlags.NonPublic | BindingFlags.Static,
+                null, new[] { typeof(IntPtr), type, typeof(IntPtr), typeof(IntPtr) }, null)
+                .Invoke(null, new object[] { control.Handle, Enum.ToObject(type, message), wParam, lParam });
+        }
+
         /// <summary>Clicks a row of a grid, as a person picks it.</summary>
         public static void ClickRow(DataGridView grid, int row, int column = 1)
         {
