@@ -110,7 +110,7 @@ namespace PCS1121
 
         private void ButtonTRANS_DATADoAdd_Click(object sender, EventArgs e)
         {
-            // The 14-character length check is made on trimmed text, but the untrimmed text is
+            // The 14-character length check is made on trimmed text, and the trimmed text is
             // what gets stored.
             if (!(this.TextBoxTRANS_N.Text.Trim().Length == 14))
             {
@@ -122,7 +122,7 @@ namespace PCS1121
                 // through this key.
                 DataRow newDataRow = this.myTRANS_DATA_M.thisTRANS_DATA_D.TRANS_DATATable.NewRow();
                 newDataRow["TRANS_UNID"] = Guid.NewGuid().ToString();
-                newDataRow["TRANS_N"] = this.TextBoxTRANS_N.Text;
+                newDataRow["TRANS_N"] = this.TextBoxTRANS_N.Text.Trim();
                 this.myTRANS_DATA_M.thisTRANS_DATA_D.TRANS_DATATable.Rows.Add(newDataRow);
                 this.TRANS_DATAEditClear();
             }
@@ -141,7 +141,7 @@ namespace PCS1121
                 // Assumes the label holds the key of a row that is still in the table. The label
                 // is set from the grid and cleared after every edit.
                 DataRow editDataRow = this.myTRANS_DATA_M.thisTRANS_DATA_D.TRANS_DATATable.Select("TRANS_UNID='" + LabelTRANS_UNID.Text.Trim() + "'")[0];
-                editDataRow["TRANS_N"] = this.TextBoxTRANS_N.Text;
+                editDataRow["TRANS_N"] = this.TextBoxTRANS_N.Text.Trim();
                 this.TRANS_DATAEditClear();
             }
         }
@@ -363,7 +363,8 @@ namespace PCS1121
                     this.SaveFileDialog1.Filter = "|*.pcs";
                     // A path taken from the open dialog is reused, so Save overwrites the file
                     // that was opened without asking. The save dialog only appears when no file is
-                    // open yet. If that dialog is cancelled, FileName stays "".
+                    // open yet. If that dialog is cancelled, FileName stays "", nothing is written
+                    // and the save reports no success.
                     if (string.IsNullOrEmpty(this.OpenFileDialog1.FileName))
                     {
                         if (this.SaveFileDialog1.ShowDialog() == DialogResult.OK)
@@ -408,6 +409,8 @@ namespace PCS1121
                         WriteAttach_File(FileName);
                         WriteTO_ORG(FileName);
                     }
+                    else
+                        return false;
 
                     MessageBox.Show("存檔成功", "存檔成功: ", MessageBoxButtons.OK, MessageBoxIcon.Information);
                 }
@@ -442,16 +445,16 @@ namespace PCS1121
                 // "a.pcs.bak" is kept as it is, while "a" becomes "a.pcs".
                 if (FileName.IndexOf(".pcs") < 0)
                     FileName += ".pcs";
-                // Storing the chosen path here makes the next Save on this dialog point to the new
+                // Storing the chosen path in both dialogs makes the next Save point to the new
                 // file.
                 SaveFileDialog1.FileName = FileName;
-                // The existing file is deleted because each Write step appends. It happens outside
-                // the try, so if the delete throws, the error does not reach the message box
-                // below.
-                if (File.Exists(FileName))
-                    File.Delete(FileName);
+                OpenFileDialog1.FileName = FileName;
                 try
                 {
+                    // The existing file is deleted because each Write step appends. A delete that
+                    // fails is reported by the message box below.
+                    if (File.Exists(FileName))
+                        File.Delete(FileName);
                     WriteAPPLY_KIND(FileName);
                     WriteAPPLY_DATA(FileName);
                     WriteFACTORY_DATA(FileName);
@@ -530,8 +533,8 @@ namespace PCS1121
         private void 關閉檔案ToolStripMenuItem_Click(object sender, EventArgs e)
         {
             // On Yes, the form is cleared only when the save succeeds, so a failed check or write
-            // leaves the user's data in place. On No, the fields are cleared but the dialog file
-            // names are kept.
+            // leaves the user's data in place. On No, the fields and the dialog file names are
+            // cleared, so the next Save asks for a path.
             if (MessageBox.Show("是否存檔??", "是否存檔??", MessageBoxButtons.YesNo, MessageBoxIcon.Question) == DialogResult.Yes)
             {
                 if (SaveFile())
@@ -544,6 +547,8 @@ namespace PCS1121
             else
             {
                 this.ClearAllControl();
+                OpenFileDialog1.FileName = "";
+                SaveFileDialog1.FileName = "";
             }
         }
 
@@ -650,6 +655,7 @@ namespace PCS1121
             this.LabelDoc_Type_Name.Text = "";
             this.LabelFACTORY_UNID.Text = "";
             this.LabelPROD_UNID.Text = "";
+            this.LabelTRANS_UNID.Text = "";
             this.ComboBoxPROD_Kind2.SelectedIndex = -1;
             this.ComboBoxCASECHANGE_C.SelectedIndex = -1;
             this.ComboBoxFACTORY_DATA_FACTORY_D1.SelectedIndex = -1;

@@ -86,30 +86,44 @@ namespace PCS1121.Tests
         [Fact]
         public void SaveAsAddsTheExtensionAndSaveThenWritesThere()
         {
+            string first = Filling.TempFile("first.pcs");
             string path = Filling.TempFile("named");
             using (var form = Ui.Start())
             {
                 Filling.Fill(form, 1);
+                Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), first, DialogResult.OK);
                 Ui.Answer(() => form.另存新檔ToolStripMenuItem.PerformClick(), path, DialogResult.OK);
                 Assert.True(File.Exists(path + ".pcs"));
-                File.Delete(path + ".pcs");
                 form.TextBoxAPPLY_DATANameChinese.Text = "改名公司";
-                Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), path + ".pcs", DialogResult.OK);
+                Assert.Equal(new[] { "存檔成功" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick()));
                 Assert.Contains("NAMECHINESE=改名公司", File.ReadAllLines(path + ".pcs"));
+                Assert.DoesNotContain("NAMECHINESE=改名公司", File.ReadAllLines(first));
             }
         }
 
         [Fact]
         public void CloseAsksToSaveAndNoEmptiesTheFormAsNewDoesAndExitEnds()
         {
+            string closed = Filling.TempFile("closed.pcs");
+            string next = Filling.TempFile("next.pcs");
             using (var form = Ui.Start())
             {
                 Filling.Fill(form, 1);
-                var messages = Ui.Answer(() => form.關閉檔案ToolStripMenuItem.PerformClick(), DialogResult.No);
+                var messages = Ui.Answer(() => form.關閉檔案ToolStripMenuItem.PerformClick(), DialogResult.Yes, "");
+                Assert.Equal(new[] { "是否存檔??" }, messages);
+                Assert.Equal("測試股份有限公司", form.TextBoxAPPLY_DATANameChinese.Text);
+                Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), closed, DialogResult.OK);
+
+                messages = Ui.Answer(() => form.關閉檔案ToolStripMenuItem.PerformClick(), DialogResult.No);
                 Assert.Equal(new[] { "是否存檔??" }, messages);
                 Assert.Equal("", form.TextBoxAPPLY_DATANameChinese.Text);
                 Assert.Equal(0, form.DataGridViewFACTORY_DATA.Rows.Count);
                 Assert.Equal(-1, form.ComboBoxTO_ORG.SelectedIndex);
+                Filling.Fill(form, 1);
+                form.TextBoxAPPLY_DATANameChinese.Text = "新公司";
+                Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), next, DialogResult.OK);
+                Assert.Contains("NAMECHINESE=新公司", File.ReadAllLines(next));
+                Assert.DoesNotContain("NAMECHINESE=新公司", File.ReadAllLines(closed));
 
                 Filling.Fill(form, 1);
                 form.開啟新檔ToolStripMenuItem.PerformClick();

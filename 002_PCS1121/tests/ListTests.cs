@@ -219,6 +219,10 @@ namespace PCS1121.Tests
                 Ui.ClickRow(form.DataGridViewTRANS_DATA_D, 1);
                 Ui.Click(form.ButtonTRANS_DATADoDelete);
                 Assert.Equal(new[] { "CI000000000000" }, Column(form.DataGridViewTRANS_DATA_D, "TRANS_N"));
+                Ui.ClickRow(form.DataGridViewTRANS_DATA_D, 0);
+                form.開啟新檔ToolStripMenuItem.PerformClick();
+                Ui.Click(form.ButtonTRANS_DATADoDelete);
+                Assert.Empty(Column(form.DataGridViewTRANS_DATA_D, "TRANS_N"));
 
                 Filling.ChooseKind(form, 10);
                 form.TextBoxAgent_Serial.Text = "S-1";
