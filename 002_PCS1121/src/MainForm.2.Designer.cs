@@ -303,6 +303,7 @@ namespace PCS1121
 				}
 				catch (Exception ex)
 				{
+					ComboBoxPROD_Kind2.DataSource = null;
 				}
 			}
 		}
@@ -408,7 +409,7 @@ namespace PCS1121
 					TextBoxAPPLY_DATACompanyID.Focus();
 					return false;
 				}
-				else if (!Versioned.IsNumeric(TextBoxAPPLY_DATACompanyID.Text) && !checkIdNumber(TextBoxAPPLY_DATACompanyID.Text))
+				else if (!System.Text.RegularExpressions.Regex.IsMatch(TextBoxAPPLY_DATACompanyID.Text, "^[0-9]+$") && !checkIdNumber(TextBoxAPPLY_DATACompanyID.Text))
 				{
 					MessageBox.Show("申請人項目:統一編號格式有誤", "申請人項目:統一編號格式有誤", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 					MainTabControl.SelectedTab = TabPageAPPLY_NO;

@@ -372,9 +372,9 @@ namespace PCS1121
             byte a;
 
             strLetter = "ABCDEFGHIJKLMNOPQRSTUVWXYZ";
-            byMapping = new object[] { 10, 11, 12, 13, 14, 15, 16, 17, 34, 18, 19, 20, 21, 22, 35, 23, 24, 25, 26, 27, 28, 29, 30, 41, 42, 33 };
+            byMapping = new object[] { 10, 11, 12, 13, 14, 15, 16, 17, 34, 18, 19, 20, 21, 22, 35, 23, 24, 25, 26, 27, 28, 29, 32, 30, 31, 33 };
             intRule = new object[] { 1, 9, 8, 7, 6, 5, 4, 3, 2, 1, 1 };
-            a = System.Convert.ToByte(Strings.InStr(strLetter, Strings.UCase(s.Substring(0, 1)), Microsoft.VisualBasic.CompareMethod.Binary));
+            a = System.Convert.ToByte(Strings.InStr(strLetter, Strings.UCase(Strings.Left(s, 1)), Microsoft.VisualBasic.CompareMethod.Binary));
             if (a <= 0)
                 return false;
             if (Strings.Len(s) < 10)
@@ -412,11 +412,11 @@ namespace PCS1121
         //斷行
         public string wordsplit(int Line_num, string input)
         {
-            //每48個英數字換行
+            //每Line_num個位元組換行
             string output = "";
             string[] values;
 
-            string word;//1行48個英數字
+            string word;//1行Line_num個位元組
 
             values = Strings.Split(input, "<br>", -1, Microsoft.VisualBasic.CompareMethod.Binary);
             int i1;
@@ -437,7 +437,7 @@ namespace PCS1121
                 {
                     word = Strings.Mid(values[i1], start, j1 - start + 1);
 
-                    if (System.Text.Encoding.Default.GetBytes(word).Length >= 48)
+                    if (System.Text.Encoding.Default.GetBytes(word).Length >= Line_num)
                     {
                         rst = rst.Insert(1 * (j1 + (chg * 4)), "<br>");  //斷行(插入換行)
                         chg = chg + 1;  //換行次數增加

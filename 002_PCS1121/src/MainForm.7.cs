@@ -54,7 +54,8 @@ namespace PCS1121
                     if ((TextBoxPRODUCT_DATAEName.Text.Trim().Length <= 0))
                     {
                         MessageBox.Show("申請資料項目:英文名稱必填", "申請資料項目:英文名稱必填", MessageBoxButtons.OK, MessageBoxIcon.Warning);
-                        MainTabControl.SelectedTab = TabPageAPPLY_NO;
+                        MainTabControl.SelectedTab = TabPageAPPLY_DATA;
+                        APPLY_DATATabControl.SelectedTab = TabPagePRODUCT_DATA;
                         TextBoxPRODUCT_DATAEName.Focus();
                         return false;
                     }
@@ -187,7 +188,7 @@ namespace PCS1121
             // numeric. Otherwise only the numeric form is accepted.
             if (RadioButtonKind4.Checked)
             {
-                if ((!isIDNO() && !Information.IsNumeric(TextBoxDESIGED_DATACompanyUID.Text)))
+                if ((!isIDNO() && !System.Text.RegularExpressions.Regex.IsMatch(TextBoxDESIGED_DATACompanyUID.Text, "^[0-9]+$")))
                 {
                     MessageBox.Show("被授權人資料:統一編號格式有誤", "被授權人資料:統一編號格式有誤", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                     MainTabControl.SelectedTab = TabPageDESIGED_DATA;
@@ -197,7 +198,7 @@ namespace PCS1121
             }
             else
             {
-                if ((!Information.IsNumeric(TextBoxDESIGED_DATACompanyUID.Text)))
+                if ((!System.Text.RegularExpressions.Regex.IsMatch(TextBoxDESIGED_DATACompanyUID.Text, "^[0-9]+$")))
                 {
                     MessageBox.Show("被授權人資料:統一編號格式有誤", "被授權人資料:統一編號格式有誤", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                     MainTabControl.SelectedTab = TabPageDESIGED_DATA;
@@ -295,7 +296,7 @@ namespace PCS1121
                 TextBoxTRANS_DATA_MCompanyUID.Focus();
                 return false;
             }
-            if ((!Information.IsNumeric(TextBoxTRANS_DATA_MCompanyUID.Text)))
+            if ((!System.Text.RegularExpressions.Regex.IsMatch(TextBoxTRANS_DATA_MCompanyUID.Text, "^[0-9]+$")))
             {
                 MessageBox.Show("證書轉換資料:統一編號格式有誤", "證書轉換資料:統一編號格式有誤", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                 MainTabControl.SelectedTab = TabPageTRANS_DATA_M;
@@ -373,7 +374,7 @@ namespace PCS1121
             string strHeadword = "ABCDEFGHIJKLMNOPQRSTUVWXYZ";
             // Each entry is paired with the letter at the same position in strHeadword; the two
             // digits of that entry are used as the first two digits of the weighted sum.
-            object[] aryCheckNum = new object[] {10, 11, 12, 13, 14, 15, 16, 17, 34, 18, 19, 20, 21, 22, 35, 23, 24, 25, 26, 27, 28, 29, 30, 41, 42, 33};
+            object[] aryCheckNum = new object[] {10, 11, 12, 13, 14, 15, 16, 17, 34, 18, 19, 20, 21, 22, 35, 23, 24, 25, 26, 27, 28, 29, 32, 30, 31, 33};
             // Weights in order: index 0 and 1 apply to the two digits from aryCheckNum, and
             // indexes 2 to 10 apply to the characters at positions 2 to 10 of the ID.
             object[] aryW2 = new object[] {1, 9, 8, 7, 6, 5, 4, 3, 2, 1, 1};

@@ -46,9 +46,8 @@ namespace PCS1121
 				TextBoxAGENT_SALEAgent_CompanyID.Focus();
 				return false;
 			}
-			// IsNumeric tests the untrimmed text and asks whether the whole string converts to a
-			// number. That is not the same as every character being a digit.
-			if (!Microsoft.VisualBasic.Information.IsNumeric(TextBoxAGENT_SALEAgent_CompanyID.Text)) {
+			// The untrimmed text must be digits only; a sign, decimal point or space is a format error.
+			if (!System.Text.RegularExpressions.Regex.IsMatch(TextBoxAGENT_SALEAgent_CompanyID.Text, "^[0-9]+$")) {
 				MessageBox.Show("以他人名義銷售:統一編號格式有誤", "以他人名義銷售:統一編號格式有誤", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 				MainTabControl.SelectedTab = TabPageAGENT_SALE;
 				TextBoxAGENT_SALEAgent_CompanyID.Focus();

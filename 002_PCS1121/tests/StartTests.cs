@@ -119,6 +119,9 @@ namespace PCS1121.Tests
                 Assert.Equal(new[] { "被授權人資料:統一編號格式有誤" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), ""));
                 form.TextBoxDESIGED_DATACompanyUID.Text = "A123456789";
                 Assert.Equal(new[] { "存檔成功" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), Filling.TempFile("licensee.pcs")));
+                form.TextBoxDESIGED_DATACompanyUID.Text = "W123456789";
+                form.TextBoxAPPLY_DATACompanyID.Text = "W123456789";
+                Assert.Equal(new[] { "存檔成功" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick()));
                 form.TextBoxAPPLY_DATACompanyID.Text = "B12345678X";
                 Assert.Equal(new[] { "申請人項目:統一編號格式有誤" }, Ui.Answer(() => form.儲存檔案ToolStripMenuItem.PerformClick(), ""));
             }
