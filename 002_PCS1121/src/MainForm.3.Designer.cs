@@ -318,7 +318,7 @@ namespace PCS1121
                 else if (RadioButtonKind2.Checked & CheckBoxIsKind8.Checked)
                 {
                     FormLetter = FormLetter.Replace("#KindOthers#", ModuleCommon.INIFileHelper.GetCharCodes(strCheckedSymbol));
-                    FormLetter = FormLetter.Replace("#KindOthersName#", ModuleCommon.INIFileHelper.GetCharCodes(CheckBoxIsKind8.Text + ":" + RadioButtonKind7.Text));
+                    FormLetter = FormLetter.Replace("#KindOthersName#", ModuleCommon.INIFileHelper.GetCharCodes(CheckBoxIsKind8.Text + ":" + RadioButtonKind2.Text));
                 }
                 else
                 {
@@ -503,6 +503,7 @@ namespace PCS1121
             }
             string basedir;
             basedir = My.MyProject.Computer.FileSystem.GetTempFileName();
+            System.IO.File.Delete(basedir);
             basedir = System.IO.Path.GetDirectoryName(basedir);
             try
             {

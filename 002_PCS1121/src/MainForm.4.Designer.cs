@@ -166,6 +166,7 @@ namespace PCS1121
 
 			// 模擬把附件列印出來
 			string path = My.MyProject.Computer.FileSystem.GetTempFileName();
+			System.IO.File.Delete(path);
 			path = System.IO.Path.GetDirectoryName(path);
 			try
 			{
@@ -533,7 +534,7 @@ namespace PCS1121
 			var txt = (TextBox)sender;
 			if (string.Compare(txt.Text, "", false) != 0)
 			{
-				var resEmail = System.Text.RegularExpressions.Regex.Match(Strings.Trim(txt.Text), "^([0-9a-zA-Z]([-.\\w]*[0-9a-zA-Z])*@([0-9a-zA-Z][-\\w]*[0-9a-zA-Z]\\.)+[a-zA-Z]{2,3})$", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+				var resEmail = System.Text.RegularExpressions.Regex.Match(Strings.Trim(txt.Text), "^([0-9a-zA-Z]([-.\\w]*[0-9a-zA-Z])*@([0-9a-zA-Z][-\\w]*[0-9a-zA-Z]\\.)+[a-zA-Z]{2,})$", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
 				if (!resEmail.Success)
 				{
 					MessageBox.Show("Email輸入格式有誤", "", MessageBoxButtons.OK, MessageBoxIcon.Information);
@@ -556,7 +557,8 @@ namespace PCS1121
 				var OD = new System.Windows.Forms.OpenFileDialog();
 				OD.Filter = "Excel files (*.xls)|*.xls";
 				OD.FilterIndex = 0;
-				OD.ShowDialog();
+				if (OD.ShowDialog() != DialogResult.OK)
+					return;
 				string sPath = OD.FileName;
 				var conn = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + sPath + ";Extended Properties='Excel 8.0;HDR=No;IMEX=1;'");
 				var apt = new System.Data.OleDb.OleDbCommand("SELECT * FROM [Sheet1$]", conn);
@@ -568,7 +570,7 @@ namespace PCS1121
 				{
 					var Row = this.myPRODUCT_DATA.thisSERIAL_DATA.SERIAL_DATATable.NewRow();
 					Row["SERIAL_UNID"] = System.Guid.NewGuid().ToString();
-					Row["SERIAL_NO"] = Convert.ToString(i + 1);
+					Row["SERIAL_NO"] = Convert.ToString(this.myPRODUCT_DATA.thisSERIAL_DATA.SERIAL_DATATable.Rows.Count + 1);
 					Row["SERIAL_S"] = dt.Rows[i][1].ToString();
 					this.myPRODUCT_DATA.thisSERIAL_DATA.SERIAL_DATATable.Rows.Add(Row);
 					SERIAL_DATAEditClear();
@@ -577,6 +579,7 @@ namespace PCS1121
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
+				MessageBox.Show("發生錯誤!!! " + ex.Message, "發生錯誤!!!", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 				ProjectData.ClearProjectError();
 			}
 

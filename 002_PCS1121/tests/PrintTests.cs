@@ -40,6 +40,16 @@ namespace PCS1121.Tests
         }
 
         [Fact]
+        public void TheSpecialCaseInUpdateModeIsNamedWithTheKindItAdds()
+        {
+            using (var form = Ui.Start())
+            {
+                Filling.Fill(form, 9);
+                Assert.Contains(Refs("自願性產品驗證:增列系列型號"), Print(form.列印申請書ToolStripMenuItem, FormPath));
+            }
+        }
+
+        [Fact]
         public void SeveralRowsGoToTheirSectionTablesAndTheApprovalOnlyForKindSeven()
         {
             using (var form = Ui.Start())
