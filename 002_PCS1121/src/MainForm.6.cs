@@ -22,7 +22,7 @@ namespace PCS1121
     {
         private void ReadAPPLY_KIND(object filepath)
         {
-            var rtnval = new StringBuilder();
+            var rtnval = new StringBuilder(1024);
             // A missing KIND key comes back as the empty default, which is then treated as kind
             // "1" so the section filters below always have a value to compare against.
             var temp_int = INIFileHelper.GetPrivateProfileString("APPLY_KIND", "KIND", "", rtnval, 1024, Convert.ToString(filepath));

@@ -451,7 +451,7 @@ namespace PCS1121
 					} else {
 					}
 				}
-				strAPPLY_KIND = "2";
+				strAPPLY_KIND = CheckBoxIsKind8.Checked ? "9" : "2";
 				GroupBoxModule.Visible = true;
 				PrintModule = true;
 				BindDataGridViewAttach_File();
