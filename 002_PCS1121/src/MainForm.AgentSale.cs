@@ -11,9 +11,9 @@ namespace PCS1121
 		/// 驗證 AGENT_SALEAgent區
 		/// </summary>
 
-		private bool VerifyAGENT_SALEA()
+		private bool VerifyAGENT_SALE()
 		{
-			// 驗證 AGENT_SALEA (Start)
+			// 驗證 AGENT_SALE (Start)
 			if (!strAPPLY_KIND.Equals("10"))
 				return true;
 			// Reached only when strAPPLY_KIND is "10". The checks run in the order of the form,
@@ -96,7 +96,7 @@ namespace PCS1121
 			// Every required field in this section is present.
 			return true;
 
-			// 驗證 AGENT_SALEA (End)
+			// 驗證 AGENT_SALE (End)
 		}
 	}
 }

@@ -431,28 +431,28 @@ namespace PCS1121
             // last row leaves it unchanged.
             if (!DataGridViewToTop(DataGridViewFACTORY_DATA))
                 return;
-            DataGridViewFACTORY_DATAEditeRow();
+            DataGridViewFACTORY_DATAEditRow();
         }
 
         private void ButtonFACTORY_DATAToPrevious_Click(object sender, EventArgs e)
         {
             if (!DataGridViewToPrevious(DataGridViewFACTORY_DATA))
                 return;
-            DataGridViewFACTORY_DATAEditeRow();
+            DataGridViewFACTORY_DATAEditRow();
         }
 
         private void ButtonFACTORY_DATAToNext_Click(object sender, EventArgs e)
         {
             if (!DataGridViewToNext(DataGridViewFACTORY_DATA))
                 return;
-            DataGridViewFACTORY_DATAEditeRow();
+            DataGridViewFACTORY_DATAEditRow();
         }
 
         private void ButtonFACTORY_DATAToBottom_Click(object sender, EventArgs e)
         {
             if (!DataGridViewToBottom(DataGridViewFACTORY_DATA))
                 return;
-            DataGridViewFACTORY_DATAEditeRow();
+            DataGridViewFACTORY_DATAEditRow();
         }
 
         private void ButtonFACTORY_DATADoDeleteAll_Click(object sender, EventArgs e)

@@ -14,7 +14,7 @@ namespace PCS1121
 		private void 列印相關附件ToolStripMenuItem_Click(System.Object sender, EventArgs e)
 		{
 			if (!VerifyAPPLY_DATA()) return;
-			if (!VerifyAGENT_SALEA()) return;
+			if (!VerifyAGENT_SALE()) return;
 			if (!VerifyAPPROVE_CASE()) return;
 			if (!VerifyCASECHANGE_DATA()) return;
 			if (!VerifyDESIGED_DATA()) return;
@@ -303,13 +303,13 @@ namespace PCS1121
 				KindString = KindString.TrimEnd(',');
 				if (!string.IsNullOrEmpty(KindString.Trim()))
 				{
-					dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye2(this.strAPPLY_KIND, KindString);
+					dt = ModuleDATA.FileSetting.GetDataBySetup_Type2(this.strAPPLY_KIND, KindString);
 					if (dt.Rows.Count == 0)
-						dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye3(this.strAPPLY_KIND);
+						dt = ModuleDATA.FileSetting.GetDataBySetup_Type3(this.strAPPLY_KIND);
 				}
 				else
 				{
-					dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye3(this.strAPPLY_KIND);
+					dt = ModuleDATA.FileSetting.GetDataBySetup_Type3(this.strAPPLY_KIND);
 				}
 				// 壹、新申請案 End
 
@@ -328,21 +328,21 @@ namespace PCS1121
 				CCCString = CCCString.TrimEnd(',');
 				if (!string.IsNullOrEmpty(CCCString.Trim()))
 				{
-					dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye1(this.strAPPLY_KIND, CCCString);
+					dt = ModuleDATA.FileSetting.GetDataBySetup_Type1(this.strAPPLY_KIND, CCCString);
 					if (dt.Rows.Count == 0 & !string.IsNullOrEmpty(KindString.Trim()))
-						dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye2(this.strAPPLY_KIND, KindString);
+						dt = ModuleDATA.FileSetting.GetDataBySetup_Type2(this.strAPPLY_KIND, KindString);
 					if (dt.Rows.Count == 0)
-						dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye3(this.strAPPLY_KIND);
+						dt = ModuleDATA.FileSetting.GetDataBySetup_Type3(this.strAPPLY_KIND);
 				}
 				else if (!string.IsNullOrEmpty(KindString.Trim()))
 				{
-					dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye2(this.strAPPLY_KIND, KindString);
+					dt = ModuleDATA.FileSetting.GetDataBySetup_Type2(this.strAPPLY_KIND, KindString);
 					if (dt.Rows.Count == 0)
-						dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye3(this.strAPPLY_KIND);
+						dt = ModuleDATA.FileSetting.GetDataBySetup_Type3(this.strAPPLY_KIND);
 				}
 				else
 				{
-					dt = ModuleDATA.FileSetting.GetDataBySetup_Tpye3(this.strAPPLY_KIND);
+					dt = ModuleDATA.FileSetting.GetDataBySetup_Type3(this.strAPPLY_KIND);
 				}
 				// 貳、舊案換證 End
 			}
@@ -561,10 +561,10 @@ namespace PCS1121
 					return;
 				string sPath = OD.FileName;
 				var conn = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + sPath + ";Extended Properties='Excel 8.0;HDR=No;IMEX=1;'");
-				var apt = new System.Data.OleDb.OleDbCommand("SELECT * FROM [Sheet1$]", conn);
+				var cmd = new System.Data.OleDb.OleDbCommand("SELECT * FROM [Sheet1$]", conn);
 				var da = new System.Data.OleDb.OleDbDataAdapter();
 				var dt = new System.Data.DataTable();
-				da.SelectCommand = apt;
+				da.SelectCommand = cmd;
 				da.Fill(dt);
 				for (int i = 0; i <= dt.Rows.Count - 1; i++)
 				{

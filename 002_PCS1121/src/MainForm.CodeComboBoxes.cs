@@ -43,11 +43,11 @@ namespace PCS1121
 				int loopTo = intRowCount;
 				for (int intRow = 1; intRow <= loopTo; intRow++)
 				{
-					DataRow drATTACH_FILE = myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.NewRow();
-					drATTACH_FILE["AGENT_UNID"] = Guid.NewGuid().ToString();
+					DataRow drAGENT_SERIAL = myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.NewRow();
+					drAGENT_SERIAL["AGENT_UNID"] = Guid.NewGuid().ToString();
 					intResult = INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + intRow.ToString(), "", stringValue, 1024, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-					drATTACH_FILE["AGENT_SERIAL"] = stringValue.ToString();
-					myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Add(drATTACH_FILE);
+					drAGENT_SERIAL["AGENT_SERIAL"] = stringValue.ToString();
+					myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Add(drAGENT_SERIAL);
 				}
 			}
 		}
@@ -156,8 +156,8 @@ namespace PCS1121
 		private void 關於ToolStripMenuItem_Click(object sender, EventArgs e)
 		{
 			//選單 - 文件 - 關於
-			AboutBox fAout = new AboutBox();
-			fAout.Show();
+			AboutBox aboutBox = new AboutBox();
+			aboutBox.Show();
 		}
 
 		private void ComboBoxFACTORY_DATA_FACTORY_D1_SelectedIndexChanged(object sender, EventArgs e)

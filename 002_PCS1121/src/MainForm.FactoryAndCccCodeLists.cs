@@ -156,13 +156,13 @@ namespace PCS1121
 		}
 		private void DataGridViewFACTORY_DATA_RowHeaderMouseClick(System.Object sender, System.Windows.Forms.DataGridViewCellMouseEventArgs e)
 		{
-			DataGridViewFACTORY_DATAEditeRow();
+			DataGridViewFACTORY_DATAEditRow();
 		}
 		private void DataGridViewFACTORY_DATA_CellClick(System.Object sender, System.Windows.Forms.DataGridViewCellEventArgs e)
 		{
-			DataGridViewFACTORY_DATAEditeRow();
+			DataGridViewFACTORY_DATAEditRow();
 		}
-		private void DataGridViewFACTORY_DATAEditeRow()
+		private void DataGridViewFACTORY_DATAEditRow()
 		{
 			if (DataGridViewFACTORY_DATA.CurrentRow == null | DataGridViewFACTORY_DATA.Rows.Count == 0)
 				return;
@@ -367,28 +367,28 @@ namespace PCS1121
 			// The editor is reloaded only when the move succeeded, as for the factory list.
 			if ((DataGridViewToTop(DataGridViewCCC_CODE)))
 			{
-				DataGridViewCCC_CODEEditeRow();
+				DataGridViewCCC_CODEEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_CCC_CODEToPrevious_Click(System.Object sender, System.EventArgs e)
 		{
 			if ((DataGridViewToPrevious(DataGridViewCCC_CODE)))
 			{
-				DataGridViewCCC_CODEEditeRow();
+				DataGridViewCCC_CODEEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_CCC_CODEToNext_Click(System.Object sender, System.EventArgs e)
 		{
 			if ((DataGridViewToNext(DataGridViewCCC_CODE)))
 			{
-				DataGridViewCCC_CODEEditeRow();
+				DataGridViewCCC_CODEEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_CCC_CODEToBottom_Click(System.Object sender, System.EventArgs e)
 		{
 			if ((DataGridViewToBottom(DataGridViewCCC_CODE)))
 			{
-				DataGridViewCCC_CODEEditeRow();
+				DataGridViewCCC_CODEEditRow();
 			}
 		}
 		/// <summary>
@@ -475,13 +475,13 @@ namespace PCS1121
 		}
 		private void DataGridViewCCC_CODE_RowHeaderMouseClick(System.Object sender, System.Windows.Forms.DataGridViewCellMouseEventArgs e)
 		{
-			DataGridViewCCC_CODEEditeRow();
+			DataGridViewCCC_CODEEditRow();
 		}
 		private void DataGridViewCCC_CODE_CellClick(System.Object sender, System.Windows.Forms.DataGridViewCellEventArgs e)
 		{
-			DataGridViewCCC_CODEEditeRow();
+			DataGridViewCCC_CODEEditRow();
 		}
-		private void DataGridViewCCC_CODEEditeRow()
+		private void DataGridViewCCC_CODEEditRow()
 		{
 			// With no current row or an empty grid, the editor keeps its current contents.
 			if (DataGridViewCCC_CODE.CurrentRow == null | DataGridViewCCC_CODE.Rows.Count == 0)
@@ -506,28 +506,28 @@ namespace PCS1121
 		{
 			if ((DataGridViewToTop(DataGridViewPROD_KIND)))
 			{
-				DataGridViewtePROD_KINDEditRow();
+				DataGridViewPROD_KINDEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_PROD_KINDToPrevious_Click(System.Object sender, System.EventArgs e)
 		{
 			if ((DataGridViewToPrevious(DataGridViewPROD_KIND)))
 			{
-				DataGridViewtePROD_KINDEditRow();
+				DataGridViewPROD_KINDEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_PROD_KINDToNext_Click(System.Object sender, System.EventArgs e)
 		{
 			if ((DataGridViewToNext(DataGridViewPROD_KIND)))
 			{
-				DataGridViewtePROD_KINDEditRow();
+				DataGridViewPROD_KINDEditRow();
 			}
 		}
 		private void ButtonPRODUCT_DATA_PROD_KINDToBottom_Click(System.Object sender, System.EventArgs e)
 		{
 			if ((DataGridViewToBottom(DataGridViewPROD_KIND)))
 			{
-				DataGridViewtePROD_KINDEditRow();
+				DataGridViewPROD_KINDEditRow();
 			}
 		}
 		/// <summary>

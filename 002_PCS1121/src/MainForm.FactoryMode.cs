@@ -164,7 +164,7 @@ namespace PCS1121
             this.Load += new EventHandler(this.MainForm_Load);
 
             this.cccCodeMark = "....-";
-            this.mastTextBoxFormat = "AAAA.AA.AA.AA.A-A";
+            this.maskTextBoxFormat = "AAAA.AA.AA.AA.A-A";
 
             this.strAPPLY_KIND = "";
             this.PrintModule = false;

@@ -30,15 +30,15 @@ namespace PCS1121
 
         private void DataGridViewCASECHANGE_DATA_RowHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
-            this.DataGridViewteCASECHANGE_DATAEditRow();
+            this.DataGridViewCASECHANGE_DATAEditRow();
         }
 
         private void DataGridViewCASECHANGE_DATA_CellClick(object sender, DataGridViewCellEventArgs e)
         {
-            this.DataGridViewteCASECHANGE_DATAEditRow();
+            this.DataGridViewCASECHANGE_DATAEditRow();
         }
 
-        private void DataGridViewteCASECHANGE_DATAEditRow()
+        private void DataGridViewCASECHANGE_DATAEditRow()
         {
             // The non-short-circuit | evaluates both conditions. Both are safe to evaluate, so
             // this works the same as ||.
@@ -78,25 +78,25 @@ namespace PCS1121
         private void ButtonTRANS_DATAToTop_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToTop(this.DataGridViewTRANS_DATA_D))
-                this.DataGridViewteTRANS_DATAEditRow();
+                this.DataGridViewTRANS_DATAEditRow();
         }
 
         private void ButtonTRANS_DATAToPrevious_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToPrevious(this.DataGridViewTRANS_DATA_D))
-                this.DataGridViewteTRANS_DATAEditRow();
+                this.DataGridViewTRANS_DATAEditRow();
         }
 
         private void ButtonTRANS_DATAToNext_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToNext(this.DataGridViewTRANS_DATA_D))
-                this.DataGridViewteTRANS_DATAEditRow();
+                this.DataGridViewTRANS_DATAEditRow();
         }
 
         private void ButtonTRANS_DATAToBottom_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToBottom(this.DataGridViewTRANS_DATA_D))
-                this.DataGridViewteTRANS_DATAEditRow();
+                this.DataGridViewTRANS_DATAEditRow();
         }
 
         /// <summary>
@@ -157,15 +157,15 @@ namespace PCS1121
 
         private void DataGridViewTRANS_DATA_D_RowHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
-            this.DataGridViewteTRANS_DATAEditRow();
+            this.DataGridViewTRANS_DATAEditRow();
         }
 
         private void DataGridViewTRANS_DATA_D_CellClick(object sender, DataGridViewCellEventArgs e)
         {
-            this.DataGridViewteTRANS_DATAEditRow();
+            this.DataGridViewTRANS_DATAEditRow();
         }
 
-        private void DataGridViewteTRANS_DATAEditRow()
+        private void DataGridViewTRANS_DATAEditRow()
         {
             if (Information.IsNothing(this.DataGridViewTRANS_DATA_D.CurrentRow) | this.DataGridViewTRANS_DATA_D.Rows.Count == 0)
                 return;
@@ -185,25 +185,25 @@ namespace PCS1121
         private void ButtonAgent_SerialToTop_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToTop(this.DataGridViewAGENT_SERIAL))
-                this.DataGridViewtenAgent_SerialEditRow();
+                this.DataGridViewAgent_SerialEditRow();
         }
 
         private void ButtonAgent_SerialToPrevious_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToPrevious(this.DataGridViewAGENT_SERIAL))
-                this.DataGridViewtenAgent_SerialEditRow();
+                this.DataGridViewAgent_SerialEditRow();
         }
 
         private void ButtonAgent_SerialToNext_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToNext(this.DataGridViewAGENT_SERIAL))
-                this.DataGridViewtenAgent_SerialEditRow();
+                this.DataGridViewAgent_SerialEditRow();
         }
 
         private void ButtonAgent_SerialToBottom_Click(object sender, EventArgs e)
         {
             if (this.DataGridViewToBottom(this.DataGridViewAGENT_SERIAL))
-                this.DataGridViewtenAgent_SerialEditRow();
+                this.DataGridViewAgent_SerialEditRow();
         }
 
         private void ButtonAgent_SerialDoDeleteAll_Click(object sender, EventArgs e)
@@ -265,15 +265,15 @@ namespace PCS1121
 
         private void DataGridViewAGENT_SERIAL_CellClick(object sender, DataGridViewCellEventArgs e)
         {
-            this.DataGridViewtenAgent_SerialEditRow();
+            this.DataGridViewAgent_SerialEditRow();
         }
 
         private void DataGridViewAGENT_SERIAL_RowHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
-            this.DataGridViewtenAgent_SerialEditRow();
+            this.DataGridViewAgent_SerialEditRow();
         }
 
-        private void DataGridViewtenAgent_SerialEditRow()
+        private void DataGridViewAgent_SerialEditRow()
         {
             if (Information.IsNothing(this.DataGridViewAGENT_SERIAL.CurrentRow) | this.DataGridViewAGENT_SERIAL.Rows.Count == 0)
                 return;
@@ -308,7 +308,7 @@ namespace PCS1121
             {
                 saveFile = false;
             }
-            else if (!(this.VerifyAGENT_SALEA()))
+            else if (!(this.VerifyAGENT_SALE()))
             {
                 saveFile = false;
             }
@@ -494,7 +494,7 @@ namespace PCS1121
         {
             if (!this.VerifyAPPLY_DATA())
                 return false;
-            else if (!(this.VerifyAGENT_SALEA()))
+            else if (!(this.VerifyAGENT_SALE()))
                 return false;
             else if (!(this.VerifyAPPROVE_CASE()))
                 return false;

@@ -311,15 +311,14 @@ namespace PCS1121
             var rtnval = new StringBuilder(1024);     //用来存储接收缓存
             //INI中CCC代码个数
             var temp_int = INIFileHelper.GetPrivateProfileString("CCC_CODE", "CCC_COUNT", "", rtnval, 1024, filepath);
-            int factory_count = 0;
-            // Despite its name, factory_count holds the number of CCC codes here.
-            int.TryParse(rtnval.ToString(), out factory_count);
+            int ccc_count = 0;
+            int.TryParse(rtnval.ToString(), out ccc_count);
 
             //清除原有CCC代码信息
             myPRODUCT_DATA.thisCCC_CODE.CCC_CodeTable.Clear();
-            if (factory_count > 0)
+            if (ccc_count > 0)
             {
-                for (int i = 1, loopTo = factory_count; i <= loopTo; i++)
+                for (int i = 1, loopTo = ccc_count; i <= loopTo; i++)
                 {
                     DataRow new_row = myPRODUCT_DATA.thisCCC_CODE.CCC_CodeTable.NewRow();
                     new_row["CCC_Code_UNID"] = Guid.NewGuid().ToString();

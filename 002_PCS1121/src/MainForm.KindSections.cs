@@ -22,7 +22,7 @@ namespace PCS1121
         private DataTable Attach_FileTable;
         private DataTable EditFile_Name;
         private string cccCodeMark;
-        private string mastTextBoxFormat;
+        private string maskTextBoxFormat;
         private readonly string APNAME = "PCS1121";
         private readonly string APVERSION = typeof(MainForm).Assembly.GetName().Version.ToString();
         #endregion
@@ -295,7 +295,7 @@ namespace PCS1121
             }
         }
 
-        private void DataGridViewtePROD_KINDEditRow()
+        private void DataGridViewPROD_KINDEditRow()
         {
             if (DataGridViewPROD_KIND.CurrentRow == null | DataGridViewPROD_KIND.Rows.Count == 0)
                 return;

@@ -48,12 +48,12 @@ namespace PCS1121
 
         private void DataGridViewPROD_KIND_CellClick(object sender, DataGridViewCellEventArgs e)
         {
-            DataGridViewtePROD_KINDEditRow();
+            DataGridViewPROD_KINDEditRow();
         }
 
         private void DataGridViewPROD_KIND_RowHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
-            DataGridViewtePROD_KINDEditRow();
+            DataGridViewPROD_KINDEditRow();
         }
         #endregion
 
@@ -147,12 +147,12 @@ namespace PCS1121
 
         private void DataGridViewCERT_DATA_CellClick(object sender, DataGridViewCellEventArgs e)
         {
-            DataGridViewteCERT_DATAEditRow();
+            DataGridViewCERT_DATAEditRow();
         }
 
         private void DataGridViewCERT_DATA_RowHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
-            DataGridViewteCERT_DATAEditRow();
+            DataGridViewCERT_DATAEditRow();
         }
 
         private bool VerifyCERT_DATAEdit()
@@ -180,7 +180,7 @@ namespace PCS1121
             row["CERT_E_DateTime"] = DateTimePickerCERT_E.Value;
         }
 
-        private void DataGridViewteCERT_DATAEditRow()
+        private void DataGridViewCERT_DATAEditRow()
         {
             if (DataGridViewCERT_DATA.CurrentRow == null | DataGridViewCERT_DATA.Rows.Count == 0)
                 return;

@@ -39,7 +39,7 @@ namespace PCS1121
             DataGridViewTRANS_DATA_D.DataSource = myTRANS_DATA_M.thisTRANS_DATA_D.TRANS_DATATable;
             DataGridViewCASECHANGE_DATA.DataSource = myCASECHANGE_DATA.CASECHANGE_DATATable;
             DataGridViewAGENT_SERIAL.DataSource = myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable;
-            TextBoxCCC_Code.Mask = mastTextBoxFormat;
+            TextBoxCCC_Code.Mask = maskTextBoxFormat;
 
             // Keeps every main tab page in a list before the control is cleared, so pages removed
             // from the control can be added back later by name.

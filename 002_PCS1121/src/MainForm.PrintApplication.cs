@@ -56,7 +56,7 @@ namespace PCS1121
         {
             if (!VerifyAPPLY_DATA())
                 return;
-            if (!VerifyAGENT_SALEA())
+            if (!VerifyAGENT_SALE())
                 return;
             if (!VerifyAPPROVE_CASE())
                 return;

@@ -10,17 +10,17 @@ namespace PCS1121.ModuleDATA
     /// </summary>
     public static class FileSetting
     {
-        public static DataTable GetDataBySetup_Tpye1(string APPLY_KIND, string CCC_Codes)
+        public static DataTable GetDataBySetup_Type1(string APPLY_KIND, string CCC_Codes)
         {
             return Select("1", APPLY_KIND, CCC_Codes);
         }
 
-        public static DataTable GetDataBySetup_Tpye2(string APPLY_KIND, string PROD_Kinds)
+        public static DataTable GetDataBySetup_Type2(string APPLY_KIND, string PROD_Kinds)
         {
             return Select("2", APPLY_KIND, PROD_Kinds);
         }
 
-        public static DataTable GetDataBySetup_Tpye3(string APPLY_KIND)
+        public static DataTable GetDataBySetup_Type3(string APPLY_KIND)
         {
             return Select("3", APPLY_KIND, null);
         }
