@@ -13,7 +13,7 @@ namespace PCS1121
         {
             // Nothing happens until MAINTABS holds the full page list, since every page is
             // re-added from it.
-            if (Information.IsNothing(MAINTABS))
+            if (MAINTABS == null)
                 return;
             RadioButton radioButton = (RadioButton)sender;
             // CheckedChanged fires for both the button losing and the button gaining the check, so
@@ -23,49 +23,45 @@ namespace PCS1121
                 // Pages are cleared and re-added from MAINTABS, so tab order always follows
                 // MAINTABS rather than the order pages were shown before.
                 MainTabControl.TabPages.Clear();
-                checked
+                foreach (TabPage tabPage in MAINTABS)
                 {
-                    foreach (TabPage tabPage in MAINTABS)
+                    // The application-kind page is always kept so the kind can be changed
+                    // again.
+                    if (tabPage.Name != "TabPageAPPLY_KIND")
                     {
-                        string name = tabPage.Name;
-                        // The application-kind page is always kept so the kind can be changed
-                        // again.
-                        if (Operators.CompareString(name, "TabPageAPPLY_KIND", false) != 0)
-                        {
-                            // Kind 3 shows the number page and the postpone page besides the kind
-                            // page and application data.
-                            if (Operators.CompareString(name, "TabPageAPPLY_NO", false) == 0 | Operators.CompareString(name, "TabPagePOSTPONE_CASE", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                            }
-                            else if (Operators.CompareString(name, "TabPageAPPLY_DATA", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                                // The product sub-tabs are rebuilt whenever the application data
-                                // page is shown, so they follow the current checkbox state.
-                                PRODUCT_DATATabControl.TabPages.Clear();
-                                if (CheckBoxIsKind8.Checked)
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPageCCC_CODE"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                                else
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPagePROD_KIND"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                            }
-                        }
-                        else
+                        // Kind 3 shows the number page and the postpone page besides the kind
+                        // page and application data.
+                        if (tabPage.Name == "TabPageAPPLY_NO" | tabPage.Name == "TabPagePOSTPONE_CASE")
                         {
                             MainTabControl.TabPages.Add(tabPage);
                         }
+                        else if (tabPage.Name == "TabPageAPPLY_DATA")
+                        {
+                            MainTabControl.TabPages.Add(tabPage);
+                            // The product sub-tabs are rebuilt whenever the application data
+                            // page is shown, so they follow the current checkbox state.
+                            PRODUCT_DATATabControl.TabPages.Clear();
+                            if (CheckBoxIsKind8.Checked)
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPageCCC_CODE"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                            else
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPagePROD_KIND"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                        }
+                    }
+                    else
+                    {
+                        MainTabControl.TabPages.Add(tabPage);
                     }
                 }
                 strAPPLY_KIND = "3";
@@ -78,50 +74,46 @@ namespace PCS1121
 
         private void RadioButtonKind4_CheckedChanged(object sender, EventArgs e)
         {
-            if (Information.IsNothing(MAINTABS))
+            if (MAINTABS == null)
                 return;
             RadioButton radioButton = (RadioButton)sender;
             if (radioButton.Checked)
             {
                 MainTabControl.TabPages.Clear();
-                checked
+                foreach (TabPage tabPage in MAINTABS)
                 {
-                    foreach (TabPage tabPage in MAINTABS)
+                    if (tabPage.Name != "TabPageAPPLY_KIND")
                     {
-                        string name = tabPage.Name;
-                        if (Operators.CompareString(name, "TabPageAPPLY_KIND", false) != 0)
-                        {
-                            // Kind 4 shows the design data page in place of the postpone page.
-                            if (Operators.CompareString(name, "TabPageAPPLY_NO", false) == 0 | Operators.CompareString(name, "TabPageDESIGED_DATA", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                            }
-                            else if (Operators.CompareString(name, "TabPageAPPLY_DATA", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                                PRODUCT_DATATabControl.TabPages.Clear();
-                                if (CheckBoxIsKind8.Checked)
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPageCCC_CODE"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                                else
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPagePROD_KIND"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                            }
-                        }
-                        else
+                        // Kind 4 shows the design data page in place of the postpone page.
+                        if (tabPage.Name == "TabPageAPPLY_NO" | tabPage.Name == "TabPageDESIGED_DATA")
                         {
                             MainTabControl.TabPages.Add(tabPage);
                         }
+                        else if (tabPage.Name == "TabPageAPPLY_DATA")
+                        {
+                            MainTabControl.TabPages.Add(tabPage);
+                            PRODUCT_DATATabControl.TabPages.Clear();
+                            if (CheckBoxIsKind8.Checked)
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPageCCC_CODE"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                            else
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPagePROD_KIND"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                        }
+                    }
+                    else
+                    {
+                        MainTabControl.TabPages.Add(tabPage);
                     }
                 }
                 strAPPLY_KIND = "4";
@@ -133,30 +125,26 @@ namespace PCS1121
 
         private void RadioButtonKind5_CheckedChanged(object sender, EventArgs e)
         {
-            if (Information.IsNothing(MAINTABS))
+            if (MAINTABS == null)
                 return;
             RadioButton radioButton = (RadioButton)sender;
             if (radioButton.Checked)
             {
                 MainTabControl.TabPages.Clear();
-                checked
+                foreach (TabPage tabPage in MAINTABS)
                 {
-                    foreach (TabPage tabPage in MAINTABS)
+                    if (tabPage.Name != "TabPageAPPLY_KIND")
                     {
-                        string name = tabPage.Name;
-                        if (Operators.CompareString(name, "TabPageAPPLY_KIND", false) != 0)
-                        {
-                            // Kind 5 has no application data page, so the product sub-tabs are
-                            // left as they were.
-                            if (Operators.CompareString(name, "TabPageAPPLY_NO", false) == 0 | Operators.CompareString(name, "TabPageTRANS_DATA_M", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                            }
-                        }
-                        else
+                        // Kind 5 has no application data page, so the product sub-tabs are
+                        // left as they were.
+                        if (tabPage.Name == "TabPageAPPLY_NO" | tabPage.Name == "TabPageTRANS_DATA_M")
                         {
                             MainTabControl.TabPages.Add(tabPage);
                         }
+                    }
+                    else
+                    {
+                        MainTabControl.TabPages.Add(tabPage);
                     }
                 }
                 strAPPLY_KIND = "5";
@@ -172,50 +160,46 @@ namespace PCS1121
 
         private void RadioButtonKind6_CheckedChanged(object sender, EventArgs e)
         {
-            if (Information.IsNothing(MAINTABS))
+            if (MAINTABS == null)
                 return;
             RadioButton radioButton = (RadioButton)sender;
             if (radioButton.Checked)
             {
                 MainTabControl.TabPages.Clear();
-                checked
+                foreach (TabPage tabPage in MAINTABS)
                 {
-                    foreach (TabPage tabPage in MAINTABS)
+                    if (tabPage.Name != "TabPageAPPLY_KIND")
                     {
-                        string name = tabPage.Name;
-                        if (Operators.CompareString(name, "TabPageAPPLY_KIND", false) != 0)
-                        {
-                            // Kind 6 shows the case-change page.
-                            if (Operators.CompareString(name, "TabPageAPPLY_NO", false) == 0 | Operators.CompareString(name, "TabPageCASECHANGE_DATA", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                            }
-                            else if (Operators.CompareString(name, "TabPageAPPLY_DATA", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                                PRODUCT_DATATabControl.TabPages.Clear();
-                                if (CheckBoxIsKind8.Checked)
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPageCCC_CODE"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                                else
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPagePROD_KIND"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                            }
-                        }
-                        else
+                        // Kind 6 shows the case-change page.
+                        if (tabPage.Name == "TabPageAPPLY_NO" | tabPage.Name == "TabPageCASECHANGE_DATA")
                         {
                             MainTabControl.TabPages.Add(tabPage);
                         }
+                        else if (tabPage.Name == "TabPageAPPLY_DATA")
+                        {
+                            MainTabControl.TabPages.Add(tabPage);
+                            PRODUCT_DATATabControl.TabPages.Clear();
+                            if (CheckBoxIsKind8.Checked)
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPageCCC_CODE"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                            else
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPagePROD_KIND"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                        }
+                    }
+                    else
+                    {
+                        MainTabControl.TabPages.Add(tabPage);
                     }
                 }
                 strAPPLY_KIND = "6";
@@ -227,50 +211,46 @@ namespace PCS1121
 
         private void RadioButtonKind7_CheckedChanged(object sender, EventArgs e)
         {
-            if (Information.IsNothing(MAINTABS))
+            if (MAINTABS == null)
                 return;
             RadioButton radioButton = (RadioButton)sender;
             if (radioButton.Checked)
             {
                 MainTabControl.TabPages.Clear();
-                checked
+                foreach (TabPage tabPage in MAINTABS)
                 {
-                    foreach (TabPage tabPage in MAINTABS)
+                    if (tabPage.Name != "TabPageAPPLY_KIND")
                     {
-                        string name = tabPage.Name;
-                        if (Operators.CompareString(name, "TabPageAPPLY_KIND", false) != 0)
-                        {
-                            // Kind 7 shows the approved-case page.
-                            if (Operators.CompareString(name, "TabPageAPPLY_NO", false) == 0 | Operators.CompareString(name, "TabPageAPPROVE_CASE", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                            }
-                            else if (Operators.CompareString(name, "TabPageAPPLY_DATA", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                                PRODUCT_DATATabControl.TabPages.Clear();
-                                if (CheckBoxIsKind8.Checked)
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPageCCC_CODE"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                                else
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPagePROD_KIND"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                            }
-                        }
-                        else
+                        // Kind 7 shows the approved-case page.
+                        if (tabPage.Name == "TabPageAPPLY_NO" | tabPage.Name == "TabPageAPPROVE_CASE")
                         {
                             MainTabControl.TabPages.Add(tabPage);
                         }
+                        else if (tabPage.Name == "TabPageAPPLY_DATA")
+                        {
+                            MainTabControl.TabPages.Add(tabPage);
+                            PRODUCT_DATATabControl.TabPages.Clear();
+                            if (CheckBoxIsKind8.Checked)
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPageCCC_CODE"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                            else
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPagePROD_KIND"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                        }
+                    }
+                    else
+                    {
+                        MainTabControl.TabPages.Add(tabPage);
                     }
                 }
                 strAPPLY_KIND = "7";
@@ -337,7 +317,7 @@ namespace PCS1121
                     strAPPLY_KIND = "9";
                     // In special-case update mode, an empty number or the bare "CI" prefix becomes
                     // "V". Any number the user has typed beyond the prefix is left alone.
-                    if (string.IsNullOrEmpty(TextBoxAPPLY_NO.Text) | Operators.CompareString(TextBoxAPPLY_NO.Text, "CI", false) == 0)
+                    if (string.IsNullOrEmpty(TextBoxAPPLY_NO.Text) | TextBoxAPPLY_NO.Text == "CI")
                         TextBoxAPPLY_NO.Text = "V";
                 }
                 else
@@ -347,7 +327,7 @@ namespace PCS1121
                     strAPPLY_KIND = "8";
                     // Outside update mode, the special case uses no prefix, so an empty number or
                     // the bare "V" is cleared.
-                    if (string.IsNullOrEmpty(TextBoxAPPLY_NO.Text) | Operators.CompareString(TextBoxAPPLY_NO.Text, "V", false) == 0)
+                    if (string.IsNullOrEmpty(TextBoxAPPLY_NO.Text) | TextBoxAPPLY_NO.Text == "V")
                         TextBoxAPPLY_NO.Text = "";
                 }
             }
@@ -364,57 +344,53 @@ namespace PCS1121
                     strAPPLY_KIND = RadioButtonAPPLY_Update.Checked ? "2" : "1";
                 // Leaving the special case restores the "CI" prefix, but only over an empty number
                 // or the bare "V".
-                if (string.IsNullOrEmpty(TextBoxAPPLY_NO.Text) | Operators.CompareString(TextBoxAPPLY_NO.Text, "V", false) == 0)
+                if (string.IsNullOrEmpty(TextBoxAPPLY_NO.Text) | TextBoxAPPLY_NO.Text == "V")
                     TextBoxAPPLY_NO.Text = "CI";
             }
         }
 
         private void RadioButtonKind10_CheckedChanged(object sender, EventArgs e)
         {
-            if (Information.IsNothing(MAINTABS))
+            if (MAINTABS == null)
                 return;
             RadioButton radioButton = (RadioButton)sender;
             if (radioButton.Checked)
             {
                 MainTabControl.TabPages.Clear();
-                checked
+                foreach (TabPage tabPage in MAINTABS)
                 {
-                    foreach (TabPage tabPage in MAINTABS)
+                    if (tabPage.Name != "TabPageAPPLY_KIND")
                     {
-                        string name = tabPage.Name;
-                        if (Operators.CompareString(name, "TabPageAPPLY_KIND", false) != 0)
-                        {
-                            // Kind 10 shows the agent-sale page.
-                            if (Operators.CompareString(name, "TabPageAPPLY_NO", false) == 0 | Operators.CompareString(name, "TabPageAGENT_SALE", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                            }
-                            else if (Operators.CompareString(name, "TabPageAPPLY_DATA", false) == 0)
-                            {
-                                MainTabControl.TabPages.Add(tabPage);
-                                PRODUCT_DATATabControl.TabPages.Clear();
-                                if (CheckBoxIsKind8.Checked)
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPageCCC_CODE"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                                else
-                                {
-                                    foreach (TabPage page in PRODUCT_DATAS)
-                                    {
-                                        if (!page.Name.Equals("TabPagePROD_KIND"))
-                                            PRODUCT_DATATabControl.TabPages.Add(page);
-                                    }
-                                }
-                            }
-                        }
-                        else
+                        // Kind 10 shows the agent-sale page.
+                        if (tabPage.Name == "TabPageAPPLY_NO" | tabPage.Name == "TabPageAGENT_SALE")
                         {
                             MainTabControl.TabPages.Add(tabPage);
                         }
+                        else if (tabPage.Name == "TabPageAPPLY_DATA")
+                        {
+                            MainTabControl.TabPages.Add(tabPage);
+                            PRODUCT_DATATabControl.TabPages.Clear();
+                            if (CheckBoxIsKind8.Checked)
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPageCCC_CODE"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                            else
+                            {
+                                foreach (TabPage page in PRODUCT_DATAS)
+                                {
+                                    if (!page.Name.Equals("TabPagePROD_KIND"))
+                                        PRODUCT_DATATabControl.TabPages.Add(page);
+                                }
+                            }
+                        }
+                    }
+                    else
+                    {
+                        MainTabControl.TabPages.Add(tabPage);
                     }
                 }
                 strAPPLY_KIND = "10";
@@ -488,16 +464,14 @@ namespace PCS1121
                 // The certificate checks below run when module 3 or 4 is selected, or when module
                 // 7 is selected and the mode combo value is not "6". Otherwise the row is added
                 // with only the four basic fields checked.
-                if (!(!RadioButtonModule3.Checked && !RadioButtonModule4.Checked) || (RadioButtonModule7.Checked && (ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString() != "6")))
+                if (RadioButtonModule3.Checked || RadioButtonModule4.Checked || (RadioButtonModule7.Checked && (ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString() != "6")))
                 {
-                    string text = MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text.Trim();
-                    DateTime now = DateAndTime.Now;
                     // The expiry date is compared as a string against today converted by
                     // subtracting 19110000 from the yyyyMMdd number, e.g. 20240315 - 19110000 =
                     // 1130315. The comparison is ordinal text, so it orders dates correctly only
                     // when both strings have the same number of digits. An expiry string that
                     // sorts below today rejects the add.
-                    if (Operators.CompareString(text, checked(Convert.ToInt32(now.ToString("yyyyMMdd")) - 19110000).ToString(), false) < 0)
+                    if (string.CompareOrdinal(MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text.Trim(), (Convert.ToInt32(DateTime.Now.ToString("yyyyMMdd")) - 19110000).ToString()) < 0)
                     {
                         MessageBox.Show("新增失敗(ISO證書已過期)", "新增失敗(ISO證書已過期)", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
                         return;
@@ -545,19 +519,14 @@ namespace PCS1121
                     }
                     else
                     {
-                        string text2 = MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text.Trim();
-                        now = DateAndTime.Now;
                         // Only a date after today reaches the one-month check. A date equal to
                         // today passes the expiry check above but gets no warning here.
-                        if (Operators.CompareString(text2, checked(Convert.ToInt32(now.ToString("yyyyMMdd")) - 19110000).ToString(), false) > 0)
+                        if (string.CompareOrdinal(MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text.Trim(), (Convert.ToInt32(DateTime.Now.ToString("yyyyMMdd")) - 19110000).ToString()) > 0)
                         {
-                            string text3 = MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text.Trim();
-                            now = DateAndTime.Now;
-                            now = now.AddMonths(1);
                             // Same conversion with one month added, e.g. 20240315 becomes 20240415
                             // and then 1130415. An expiry before that only warns, and the add
                             // still goes ahead.
-                            if (Operators.CompareString(text3, checked(Convert.ToInt32(now.ToString("yyyyMMdd")) - 19110000).ToString(), false) < 0)
+                            if (string.CompareOrdinal(MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text.Trim(), (Convert.ToInt32(DateTime.Now.AddMonths(1).ToString("yyyyMMdd")) - 19110000).ToString()) < 0)
                             {
                                 MessageBox.Show("ISO證書有效期限最好為一個月以上，以免ISO證書過期無法進行印證。", "ISO證書有效期限最好為一個月以上，以免ISO證書過期無法進行印證。", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
                             }
@@ -575,17 +544,17 @@ namespace PCS1121
                 // form is validated above.
                 dataRow["FACTORY_C"] = MaskedTextBoxFACTORY_DATA_FACTORY_C1.Text;
                 dataRow["FACTORY_C_DateTime"] = DateTimePickerFACTORY_DATA_FACTORY_C1.Value;
-                dataRow["FACTORY_D"] = RuntimeHelpers.GetObjectValue(ComboBoxFACTORY_DATA_FACTORY_D1.SelectedValue);
-                dataRow["FACTORY_S"] = RuntimeHelpers.GetObjectValue(ComboBoxFACTORY_DATA_FACTORY_S1.SelectedValue);
+                dataRow["FACTORY_D"] = ComboBoxFACTORY_DATA_FACTORY_D1.SelectedValue;
+                dataRow["FACTORY_S"] = ComboBoxFACTORY_DATA_FACTORY_S1.SelectedValue;
                 dataRow["FACTORY_N"] = TextBoxFACTORY_DATA_FACTORY_N1.Text;
                 dataRow["FACTORY_E"] = TextBoxFACTORY_DATA_FACTORY_N1E.Text;
-                dataRow["FACTORY_O"] = RuntimeHelpers.GetObjectValue(ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue);
+                dataRow["FACTORY_O"] = ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue;
                 dataRow["FACTORY_L"] = ComboBoxFACTORY_DATA_FACTORY_O1.Text;
                 dataRow["FACTORY_R"] = TextBoxFACTORY_DATA_FACTORY_R1.Text;
                 dataRow["FACTORY_U"] = TextBoxFACTORY_DATA_FACTORY_U1.Text;
                 // A hidden mode combo stores an empty string rather than its stale selection.
                 if (ComboBoxFACTORY_DATA_FACTORY_M1.Visible)
-                    dataRow["FACTORY_M"] = RuntimeHelpers.GetObjectValue(ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue);
+                    dataRow["FACTORY_M"] = ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue;
                 else
                     dataRow["FACTORY_M"] = "";
                 myFACTORY_DATA.FACTORY_DATATable.Rows.Add(dataRow);

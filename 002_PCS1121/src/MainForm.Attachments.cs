@@ -25,13 +25,7 @@ namespace PCS1121
 			if (!VerifyCCC_CODE()) return;
 			if (!VerifySERIAL_DATA()) return;
 			if (!VerifyTRANS_DATA_M()) return;
-			string CheckedImg = PCS1121.My.Resources.Resources.CheckedSymbol;
-			string UncheckImg = PCS1121.My.Resources.Resources.UncheckSymbol;
 
-			bool discontinuedCertificates = false;
-			bool isAgentSale = false;
-			bool isMultipleSerial = false;
-			bool isMod2_2_1 = false;
 			string serialMessage = "空白";
 			var word = new System.Text.StringBuilder();
 
@@ -85,7 +79,6 @@ namespace PCS1121
 				}
 				else if (this.myPRODUCT_DATA.thisSERIAL_DATA.SERIAL_DATATable.Rows.Count > 1)
 				{
-					isMultipleSerial = true;
 					word = word.Replace("#SERIAL_S#", ("如附件").GetCharCodes());
 				}
 				else
@@ -177,12 +170,9 @@ namespace PCS1121
 				System.Diagnostics.Process.Start(path + "\\申請商品驗證登錄應檢附文件.doc");
 				// End 三、申請商品驗證登錄應檢附文件
 			}
-			catch (Exception ex)
+			catch (Exception)
 			{
-				ProjectData.SetProjectError(ex);
-				var ex1 = ex;
 				MessageBox.Show("發生錯誤!!!", "發生錯誤!!!", MessageBoxButtons.OK, MessageBoxIcon.Hand);
-				ProjectData.ClearProjectError();
 			}
 		}
 
@@ -196,12 +186,9 @@ namespace PCS1121
 				string strDay = inDate.Day.ToString().PadLeft(2, '0');
 				outReturn = strYear + strMonth + strDay;
 			}
-			catch (Exception ex)
+			catch (Exception)
 			{
-				ProjectData.SetProjectError(ex);
-				var ex1 = ex;
 				outReturn = "";
-				ProjectData.ClearProjectError();
 			}
 			return outReturn;
 		}
@@ -218,12 +205,9 @@ namespace PCS1121
 					int d = int.Parse(inROCstr.Substring(5, 2));
 					outDate = new System.DateTime(Y, m, d);
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
-					ProjectData.SetProjectError(ex);
-					var ex1 = ex;
 					outDate = DateAndTime.Now;
-					ProjectData.ClearProjectError();
 				}
 			}
 			else
@@ -389,7 +373,7 @@ namespace PCS1121
 		{
 			if (this.OpenFileDialog2.ShowDialog() == DialogResult.OK)
 			{
-				if (Information.IsNothing(EditFile_Name))
+				if (EditFile_Name == null)
 				{
 					EditFile_Name = new System.Data.DataTable();
 					EditFile_Name.Columns.Add(new System.Data.DataColumn("File_Name", typeof(string)));
@@ -465,12 +449,9 @@ namespace PCS1121
 					}
 				}
 			}
-			catch (Exception ex)
+			catch (Exception)
 			{
-				ProjectData.SetProjectError(ex);
-				var ex1 = ex;
 				MessageBox.Show("網路連線發生錯誤!!", "網路連線發生錯誤!!", MessageBoxButtons.OK, MessageBoxIcon.Information);
-				ProjectData.ClearProjectError();
 			}
 
 		}
@@ -578,9 +559,7 @@ namespace PCS1121
 			}
 			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(ex);
 				MessageBox.Show("發生錯誤!!! " + ex.Message, "發生錯誤!!!", MessageBoxButtons.OK, MessageBoxIcon.Hand);
-				ProjectData.ClearProjectError();
 			}
 
 		}

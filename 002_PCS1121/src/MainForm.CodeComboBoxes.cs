@@ -11,48 +11,47 @@ namespace PCS1121
 {
 	public partial class MainForm : System.Windows.Forms.Form
 	{
-		private void WriteAGENT_SALE(object filepath)
+		private void WriteAGENT_SALE(string filepath)
 		{
 			if (!strAPPLY_KIND.Equals("10"))
 				return;
-			long lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_APPLYNO", TextBoxAGENT_SALEAgent_ApplyNo.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_COMPANYID", TextBoxAGENT_SALEAgent_CompanyID.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFMANAGER", TextBoxAGENT_SALEAgent_NameOfManager.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFCONTACT", TextBoxAGENT_SALEAgent_NameOfContact.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMECHINESE", TextBoxAGENT_SALEAgent_NameChinese.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_ADDRESSCHINESE", TextBoxAGENT_SALEAgent_AddressChinese.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_TELOFCONTACT", TextBoxAGENT_SALEAgent_TelOfContact.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_EMAIL", TextBoxAGENT_SALEAgent_Email.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_DATE", MaskedTextBoxAGENT_SALEAgent_Date.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_PRODUCTNAME", TextBoxAGENT_SALEAgent_ProductName.Text, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+			long lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_APPLYNO", TextBoxAGENT_SALEAgent_ApplyNo.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_COMPANYID", TextBoxAGENT_SALEAgent_CompanyID.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFMANAGER", TextBoxAGENT_SALEAgent_NameOfManager.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFCONTACT", TextBoxAGENT_SALEAgent_NameOfContact.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMECHINESE", TextBoxAGENT_SALEAgent_NameChinese.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_ADDRESSCHINESE", TextBoxAGENT_SALEAgent_AddressChinese.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_TELOFCONTACT", TextBoxAGENT_SALEAgent_TelOfContact.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_EMAIL", TextBoxAGENT_SALEAgent_Email.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_DATE", MaskedTextBoxAGENT_SALEAgent_Date.Text, filepath);
+			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_PRODUCTNAME", TextBoxAGENT_SALEAgent_ProductName.Text, filepath);
 		}
 
-		private void ReadAGENT_SERIAL(object filepath)
+		private void ReadAGENT_SERIAL(string filepath)
 		{
 			if (!strAPPLY_KIND.Equals("10"))
 				return;
 			int intResult = 0;
 			System.Text.StringBuilder stringValue = new System.Text.StringBuilder(1024);
-			intResult = INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", "", stringValue, 1024, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+			intResult = INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", "", stringValue, 1024, filepath);
 			//針對中間有空行導致的問題做修改
 			int intRowCount = 0;
 			int.TryParse(stringValue.ToString(), out intRowCount);
 			myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Clear();
 			if (intRowCount > 0)
 			{
-				int loopTo = intRowCount;
-				for (int intRow = 1; intRow <= loopTo; intRow++)
+				for (int intRow = 1; intRow <= intRowCount; intRow++)
 				{
 					DataRow drAGENT_SERIAL = myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.NewRow();
 					drAGENT_SERIAL["AGENT_UNID"] = Guid.NewGuid().ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + intRow.ToString(), "", stringValue, 1024, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+					intResult = INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drAGENT_SERIAL["AGENT_SERIAL"] = stringValue.ToString();
 					myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Add(drAGENT_SERIAL);
 				}
 			}
 		}
 
-		private void WriteAGENT_SERIAL(object filepath)
+		private void WriteAGENT_SERIAL(string filepath)
 		{
 			if (!strAPPLY_KIND.Equals("10"))
 				return;
@@ -60,37 +59,36 @@ namespace PCS1121
 			int iRow;
 			if (myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Count > 0)
 			{
-				lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Count.ToString(), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+				lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Count.ToString(), filepath);
 				iRow = 1;
 				foreach (DataRow row in myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows)
 				{
-					lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + iRow.ToString(), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(INIFileHelper.GetString(row["AGENT_SERIAL"])), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+					lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + iRow.ToString(), INIFileHelper.GetString(row["AGENT_SERIAL"]), filepath);
 					iRow++;
 				}
 			}
 		}
 
-		private void ReadAttach_File(object filepath)
+		private void ReadAttach_File(string filepath)
 		{
 			int intResult;
 			System.Text.StringBuilder stringValue = new System.Text.StringBuilder(1024);
-			intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_COUNT", "", stringValue, 1024, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+			intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_COUNT", "", stringValue, 1024, filepath);
 			//針對中間有空行導致的問題做修改
 			int intRowCount = 0;
 			int.TryParse(stringValue.ToString(), out intRowCount);
 			myAttach_File.Attach_FileTable.Clear();
 			if (intRowCount > 0)
 			{
-				int loopTo = intRowCount;
-				for (int intRow = 1; intRow <= loopTo; intRow++)
+				for (int intRow = 1; intRow <= intRowCount; intRow++)
 				{
 					DataRow drATTACH_FILE = myAttach_File.Attach_FileTable.NewRow();
 					drATTACH_FILE["ATTACH_FILE_UNID"] = Guid.NewGuid().ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_TYPE" + intRow.ToString(), "", stringValue, 1024, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_TYPE" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drATTACH_FILE["DOC_TYPE"] = stringValue.ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_KIND" + intRow.ToString(), "", stringValue, 1024, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_KIND" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drATTACH_FILE["DOC_KIND"] = stringValue.ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_NAME" + intRow.ToString(), "", stringValue, 1024, Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_NAME" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drATTACH_FILE["FILE_NAME"] = stringValue.ToString();
 					myAttach_File.Attach_FileTable.Rows.Add(drATTACH_FILE);
 				}
@@ -104,7 +102,7 @@ namespace PCS1121
 						var FileCount = 0;
 						foreach (DataRow row1 in myAttach_File.Attach_FileTable.Rows)
 						{
-							if (Conversions.ToBoolean(Operators.AndObject(Operators.AndObject(Operators.AndObject(Operators.CompareObjectEqual(row["DOC_TYPE"], row1["DOC_TYPE"], false), Operators.CompareObjectEqual(row["DOC_KIND"], row1["DOC_KIND"], false)), !string.IsNullOrEmpty(row["DOC_TYPE"].ToString())), !string.IsNullOrEmpty(row["DOC_KIND"].ToString()))))
+							if (row["DOC_TYPE"].Equals(row1["DOC_TYPE"]) && row["DOC_KIND"].Equals(row1["DOC_KIND"]) && !string.IsNullOrEmpty(row["DOC_TYPE"].ToString()) && !string.IsNullOrEmpty(row["DOC_KIND"].ToString()))
 							{
 								DataRow drdtFILE_NAME = dtFILE_NAME.NewRow();
 								drdtFILE_NAME["FILE_NAME"] = row1["FILE_NAME"];
@@ -119,7 +117,7 @@ namespace PCS1121
 			}
 		}
 
-		private void WriteAttach_File(object filepath)
+		private void WriteAttach_File(string filepath)
 		{
 			int iFile = 0;
 			long intResult;
@@ -128,18 +126,18 @@ namespace PCS1121
 				foreach (DataRow row in Attach_FileTable.Rows)
 				{
 					DataTable dtFILE_NAME = (DataTable)row["File_Name"];
-					iFile = checked(iFile + dtFILE_NAME.Rows.Count);
+					iFile = iFile + dtFILE_NAME.Rows.Count;
 				}
-				intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_COUNT", iFile.ToString(), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+				intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_COUNT", iFile.ToString(), filepath);
 				int iRow = 1;
 				foreach (DataRow row in Attach_FileTable.Rows)
 				{
 					DataTable dtFILE_NAME = (DataTable)row["File_Name"];
 					foreach (DataRow row1 in dtFILE_NAME.Rows)
 					{
-						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_TYPE" + iRow.ToString(), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(INIFileHelper.GetString(row["DOC_TYPE"])), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_KIND" + iRow.ToString(), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(INIFileHelper.GetString(row["DOC_KIND"])), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
-						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_NAME" + iRow.ToString(), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(INIFileHelper.GetString(row1["File_Name"])), Microsoft.VisualBasic.CompilerServices.Conversions.ToString(filepath));
+						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_TYPE" + iRow.ToString(), INIFileHelper.GetString(row["DOC_TYPE"]), filepath);
+						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_KIND" + iRow.ToString(), INIFileHelper.GetString(row["DOC_KIND"]), filepath);
+						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_NAME" + iRow.ToString(), INIFileHelper.GetString(row1["File_Name"]), filepath);
 						iRow++;
 					}
 				}
@@ -174,7 +172,7 @@ namespace PCS1121
 				{
 					ComboBoxFACTORY_DATA_FACTORY_D1.SelectedValue = TextBoxFACTORY_DATA_FACTORY_D1.Text.Trim();
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					TextBoxFACTORY_DATA_FACTORY_D1.Text = "";
 					ComboBoxFACTORY_DATA_FACTORY_D1.SelectedIndex = -1;
@@ -189,11 +187,11 @@ namespace PCS1121
 			if (TextBoxFACTORY_DATA_FACTORY_O1.Text.Length > 1)
 			{
 				TextBoxFACTORY_DATA_FACTORY_S1.Text = TextBoxFACTORY_DATA_FACTORY_O1.Text.Substring(0, 2);
-				TextBoxFACTORY_DATA_FACTORY_S1_TextChanged(RuntimeHelpers.GetObjectValue(sender), e);
+				TextBoxFACTORY_DATA_FACTORY_S1_TextChanged(sender, e);
 				TextBoxFACTORY_DATA_FACTORY_N1E.BackColor = Color.White;
 				TextBoxFACTORY_DATA_FACTORY_A1E.BackColor = Color.White;
 				if (RadioButtonModule3.Checked || RadioButtonModule4.Checked ||
-				(RadioButtonModule7.Checked && Operators.CompareString(ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString(), "6", false) != 0))
+				(RadioButtonModule7.Checked && ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString() != "6"))
 				{
 					if (!TextBoxFACTORY_DATA_FACTORY_S1.Text.Trim().Equals("TW"))
 					{
@@ -202,7 +200,7 @@ namespace PCS1121
 					}
 				}
 			}
-			if (Conversions.ToBoolean(Operators.CompareObjectEqual(ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue, "other", false)))
+			if ("other".Equals(ComboBoxFACTORY_DATA_FACTORY_O1.SelectedValue))
 			{
 				MessageBox.Show("需於列印出之申請書中將正確之品管驗證機構填入，以利後續申請作業", "需於列印出之申請書中將正確之品管驗證機構填入，以利後續申請作業", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 			}
@@ -218,10 +216,10 @@ namespace PCS1121
 					if (TextBoxFACTORY_DATA_FACTORY_O1.Text.Length > 1)
 					{
 						TextBoxFACTORY_DATA_FACTORY_S1.Text = TextBoxFACTORY_DATA_FACTORY_O1.Text.Substring(0, 2);
-						TextBoxFACTORY_DATA_FACTORY_S1_TextChanged(RuntimeHelpers.GetObjectValue(sender), e);
+						TextBoxFACTORY_DATA_FACTORY_S1_TextChanged(sender, e);
 					}
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					TextBoxFACTORY_DATA_FACTORY_O1.Text = "";
 					ComboBoxFACTORY_DATA_FACTORY_O1.SelectedIndex = -1;
@@ -243,7 +241,7 @@ namespace PCS1121
 				{
 					ComboBoxFACTORY_DATA_FACTORY_S1.SelectedValue = TextBoxFACTORY_DATA_FACTORY_S1.Text.Trim();
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					TextBoxFACTORY_DATA_FACTORY_S1.Text = "";
 					ComboBoxFACTORY_DATA_FACTORY_S1.SelectedIndex = -1;
@@ -282,7 +280,7 @@ namespace PCS1121
 				{
 					ComboBoxCASECHANGE_C.SelectedValue = TextBoxCASECHANGE_C.Text.Trim();
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					TextBoxCASECHANGE_C.Text = "";
 					ComboBoxCASECHANGE_C.SelectedIndex = -1;
@@ -301,7 +299,7 @@ namespace PCS1121
 					DataTable dt = TableAdapter.GetDataByprodKind_Code_ID(Conversions.ToString(ComboBoxPROD_Kind.SelectedValue));
 					ComboBoxPROD_Kind2.DataSource = dt;
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					ComboBoxPROD_Kind2.DataSource = null;
 				}
@@ -316,7 +314,7 @@ namespace PCS1121
 				{
 					ComboBoxPROD_Kind.SelectedValue = TextBoxPROD_Kind.Text.Trim();
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					TextBoxPROD_Kind.Text = "";
 					ComboBoxPROD_Kind.SelectedIndex = -1;
@@ -341,7 +339,7 @@ namespace PCS1121
 					TextBoxREPORT_L.SelectionStart = TextBoxREPORT_L.Text.Length; //set start line for caret
 					ComboBoxREPORT_L.SelectedValue = TextBoxREPORT_L.Text.Trim();
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					ComboBoxREPORT_L.SelectedIndex = -1;
 				}
@@ -362,7 +360,7 @@ namespace PCS1121
 				{
 					ComboBoxCERT_T.SelectedValue = TextBoxCERT_T.Text.Trim();
 				}
-				catch (Exception ex)
+				catch (Exception)
 				{
 					TextBoxCERT_T.Text = "";
 					ComboBoxCERT_T.SelectedIndex = -1;

@@ -23,8 +23,8 @@ namespace PCS1121
                 this.TextBoxFACTORY_DATA_FACTORY_S1.Visible = true;
                 this.ComboBoxFACTORY_DATA_FACTORY_S1.Visible = true;
 
-                if (Operators.CompareString(this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString(), "3", false) == 0 |
-                    Operators.CompareString(this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString(), "4", false) == 0)
+                if (this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString() == "3" |
+                    this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString() == "4")
                 {
                     this.Label28.Text = "品管證書核發機構";
                     PCS1121.TBFPDBDataSet.Normal_CodeDataTable dataTable;
@@ -36,7 +36,7 @@ namespace PCS1121
                     this.ComboBoxFACTORY_DATA_FACTORY_O1.DataSource = dataTable;
                     this.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedIndex = -1;
                 }
-                else if (Operators.CompareString(this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString(), "6", false) == 0)
+                else if (this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedValue.ToString() == "6")
                 {
                     this.Label28.Text = "工廠檢查機構";
                     this.Label97.Text = "工廠檢查機構國別";
@@ -68,17 +68,10 @@ namespace PCS1121
                     this.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedIndex = -1;
                 }
             }
-            catch (System.Exception exception)
+            catch (System.Exception)
             {
-                ProjectData.SetProjectError(exception);
-                System.Exception ex;
-
-                ex = exception;
-
                 this.TextBoxFACTORY_DATA_FACTORY_M1.Text = "";
                 this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedIndex = -1;
-
-                ProjectData.ClearProjectError();
             }
         }
 
@@ -97,8 +90,8 @@ namespace PCS1121
                     this.TextBoxFACTORY_DATA_FACTORY_S1.Visible = true;
                     this.ComboBoxFACTORY_DATA_FACTORY_S1.Visible = true;
 
-                    if (Operators.CompareString(this.TextBoxFACTORY_DATA_FACTORY_M1.Text.Trim(), "3", false) == 0 |
-                        Operators.CompareString(this.TextBoxFACTORY_DATA_FACTORY_M1.Text.Trim(), "4", false) == 0)
+                    if (this.TextBoxFACTORY_DATA_FACTORY_M1.Text.Trim() == "3" |
+                        this.TextBoxFACTORY_DATA_FACTORY_M1.Text.Trim() == "4")
                     {
                         this.Label28.Text = "品管證書核發機構";
                         PCS1121.TBFPDBDataSet.Normal_CodeDataTable dataTable;
@@ -110,7 +103,7 @@ namespace PCS1121
                         this.ComboBoxFACTORY_DATA_FACTORY_O1.DataSource = dataTable;
                         this.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedIndex = -1;
                     }
-                    else if (Operators.CompareString(this.TextBoxFACTORY_DATA_FACTORY_M1.Text.Trim(), "6", false) == 0)
+                    else if (this.TextBoxFACTORY_DATA_FACTORY_M1.Text.Trim() == "6")
                     {
                         this.Label28.Text = "工廠檢查機構";
                         this.Label97.Text = "工廠檢查機構國別";
@@ -142,17 +135,10 @@ namespace PCS1121
                         this.ComboBoxFACTORY_DATA_FACTORY_O1.SelectedIndex = -1;
                     }
                 }
-                catch (System.Exception exception)
+                catch (System.Exception)
                 {
-                    ProjectData.SetProjectError(exception);
-                    System.Exception ex;
-
-                    ex = exception;
-
                     this.TextBoxFACTORY_DATA_FACTORY_M1.Text = "";
                     this.ComboBoxFACTORY_DATA_FACTORY_M1.SelectedIndex = -1;
-
-                    ProjectData.ClearProjectError();
                 }
             }
         }
@@ -205,18 +191,18 @@ namespace PCS1121
         // 依上頁頁籤決定MainTab上的頁籤名稱
         private void MainTabControl_MouseClick(object sender, System.Windows.Forms.MouseEventArgs e)
         {
-            if (Operators.CompareString(this.MainTabControl.SelectedTab.Name, "TabPageAPPLY_NO", false) == 0)
+            if (this.MainTabControl.SelectedTab.Name == "TabPageAPPLY_NO")
             {
-                this.GroupBox1.Text = Conversions.ToString(Interaction.IIf(this.RadioButtonKind10.Checked, "證書名義人資料", "申請人資料"));
+                this.GroupBox1.Text = this.RadioButtonKind10.Checked ? "證書名義人資料" : "申請人資料";
             }
-            else if (Operators.CompareString(this.MainTabControl.SelectedTab.Name, "TabPageAGENT_SALE", false) == 0)
+            else if (this.MainTabControl.SelectedTab.Name == "TabPageAGENT_SALE")
             {
-                this.Label80.Text = Conversions.ToString(Interaction.IIf(this.RadioButtonKind10.Checked, "銷售者名稱", "營業所名稱"));
+                this.Label80.Text = this.RadioButtonKind10.Checked ? "銷售者名稱" : "營業所名稱";
             }
-            else if (Operators.CompareString(this.MainTabControl.SelectedTab.Name, "TabPageAPPLY_DATA", false) == 0)
+            else if (this.MainTabControl.SelectedTab.Name == "TabPageAPPLY_DATA")
             {
                 bool bFlag;
-                bFlag = Conversions.ToBoolean(this.RadioButtonModule2.Checked == true ? false : true);
+                bFlag = !this.RadioButtonModule2.Checked;
 
                 this.Label28.Visible = bFlag;
                 this.TextBoxFACTORY_DATA_FACTORY_O1.Visible = bFlag;
@@ -313,7 +299,7 @@ namespace PCS1121
 
         private void RadioButton1_CheckedChanged(object sender, System.EventArgs e)
         {
-            if (Information.IsNothing(this.MAINTABS))
+            if (this.MAINTABS == null)
                 return;
 
             RadioButton rb;
@@ -368,7 +354,6 @@ namespace PCS1121
             int i1;
             int i2;
             int i3;
-            string strTemp;
             byte a;
 
             strLetter = "ABCDEFGHIJKLMNOPQRSTUVWXYZ";

@@ -42,7 +42,7 @@ namespace PCS1121
         {
             // The non-short-circuit | evaluates both conditions. Both are safe to evaluate, so
             // this works the same as ||.
-            if (Information.IsNothing(this.DataGridViewCASECHANGE_DATA.CurrentRow) | this.DataGridViewCASECHANGE_DATA.Rows.Count == 0)
+            if (this.DataGridViewCASECHANGE_DATA.CurrentRow == null | this.DataGridViewCASECHANGE_DATA.Rows.Count == 0)
                 return;
             var thisRow = this.DataGridViewCASECHANGE_DATA.CurrentRow;
             // The grid row is mapped back to the DataTable by its key, because grid order can
@@ -52,10 +52,10 @@ namespace PCS1121
             this.LabelCASECHANGE_UNID.Text = Conversions.ToString(thisDataRow["CASECHANGE_UNID"]);
             // The combo box and the text box are filled only when CASECHANGE_C has a value. When
             // it is DBNull, they keep whatever they showed before.
-            if (!(DBNull.Value.Equals(RuntimeHelpers.GetObjectValue(thisDataRow["CASECHANGE_C"]))))
+            if (!(DBNull.Value.Equals(thisDataRow["CASECHANGE_C"])))
             {
-                this.ComboBoxCASECHANGE_C.SelectedValue = RuntimeHelpers.GetObjectValue(thisDataRow["CASECHANGE_C"]);
-                this.TextBoxCASECHANGE_C.Text = Conversions.ToString(Interaction.IIf(DBNull.Value.Equals(RuntimeHelpers.GetObjectValue(thisDataRow["CASECHANGE_C"])), "", RuntimeHelpers.GetObjectValue(thisDataRow["CASECHANGE_C"])));
+                this.ComboBoxCASECHANGE_C.SelectedValue = thisDataRow["CASECHANGE_C"];
+                this.TextBoxCASECHANGE_C.Text = DBNull.Value.Equals(thisDataRow["CASECHANGE_C"]) ? "" : Conversions.ToString(thisDataRow["CASECHANGE_C"]);
             }
 
             this.TextBoxCASECHANGE_B.Text = Conversions.ToString(thisDataRow["CASECHANGE_B"]);
@@ -167,7 +167,7 @@ namespace PCS1121
 
         private void DataGridViewTRANS_DATAEditRow()
         {
-            if (Information.IsNothing(this.DataGridViewTRANS_DATA_D.CurrentRow) | this.DataGridViewTRANS_DATA_D.Rows.Count == 0)
+            if (this.DataGridViewTRANS_DATA_D.CurrentRow == null | this.DataGridViewTRANS_DATA_D.Rows.Count == 0)
                 return;
             var thisRow = this.DataGridViewTRANS_DATA_D.CurrentRow;
             var thisTRANS_UNID = thisRow.Cells["TRANS_UNID"].Value.ToString();
@@ -218,7 +218,7 @@ namespace PCS1121
             // case-sensitive and does not trim. "ab" and "AB" are both accepted.
             foreach (DataRow thisrow in this.myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows)
             {
-                if (Operators.CompareString(Convert.ToString(RuntimeHelpers.GetObjectValue(thisrow["Agent_Serial"])), TextBoxAgent_Serial.Text, false) == 0)
+                if (Convert.ToString(thisrow["Agent_Serial"]) == TextBoxAgent_Serial.Text)
                 {
                     MessageBox.Show("系列型號已輸入重覆 ", "系列型號已重覆輸入", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
                     return;
@@ -242,7 +242,7 @@ namespace PCS1121
             // present in the list is rejected.
             foreach (DataRow thisrow in this.myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows)
             {
-                if (Operators.CompareString(Convert.ToString(RuntimeHelpers.GetObjectValue(thisrow["Agent_Serial"])), TextBoxAgent_Serial.Text, false) == 0)
+                if (Convert.ToString(thisrow["Agent_Serial"]) == TextBoxAgent_Serial.Text)
                 {
                     MessageBox.Show("系列型號已輸入重覆 ", "系列型號已重覆輸入", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
                     return;
@@ -275,7 +275,7 @@ namespace PCS1121
 
         private void DataGridViewAgent_SerialEditRow()
         {
-            if (Information.IsNothing(this.DataGridViewAGENT_SERIAL.CurrentRow) | this.DataGridViewAGENT_SERIAL.Rows.Count == 0)
+            if (this.DataGridViewAGENT_SERIAL.CurrentRow == null | this.DataGridViewAGENT_SERIAL.Rows.Count == 0)
                 return;
             var thisRow = this.DataGridViewAGENT_SERIAL.CurrentRow;
             var thisAgent_UNID = thisRow.Cells["Agent_UNID"].Value.ToString();
@@ -416,10 +416,7 @@ namespace PCS1121
                 }
                 catch (Exception ex)
                 {
-                    ProjectData.SetProjectError(ex);
-                    Exception err = ex;
-                    MessageBox.Show("存檔錯誤", "存檔錯誤: " + err.Message, MessageBoxButtons.OK, MessageBoxIcon.Hand);
-                    ProjectData.ClearProjectError();
+                    MessageBox.Show("存檔錯誤", "存檔錯誤: " + ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Hand);
                     return false;
                 }
 
@@ -478,10 +475,7 @@ namespace PCS1121
                 }
                 catch (Exception ex)
                 {
-                    ProjectData.SetProjectError(ex);
-                    Exception err = ex;
-                    MessageBox.Show("存檔錯誤", "存檔錯誤: " + err.Message, MessageBoxButtons.OK, MessageBoxIcon.Hand);
-                    ProjectData.ClearProjectError();
+                    MessageBox.Show("存檔錯誤", "存檔錯誤: " + ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Hand);
                 }
             }
         }
@@ -674,7 +668,7 @@ namespace PCS1121
             this.DataGridViewDoDeleteAll(this.myCASECHANGE_DATA.CASECHANGE_DATATable);
             this.DataGridViewDoDeleteAll(this.myTRANS_DATA_M.thisTRANS_DATA_D.TRANS_DATATable);
             this.DataGridViewDoDeleteAll(this.myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable);
-            if (!Information.IsNothing(this.Attach_FileTable))
+            if (this.Attach_FileTable != null)
             {
                 // Each attachment row keeps its file list as a nested DataTable in "File_Name".
                 // The nested table is emptied and its count set back to "0", so the row itself
@@ -683,7 +677,7 @@ namespace PCS1121
                 {
                     thisDataRow["FileCount"] = "0";
                     var thisDataTable = (DataTable)thisDataRow["File_Name"];
-                    if (!Information.IsNothing(thisDataTable))
+                    if (thisDataTable != null)
                         thisDataTable.Rows.Clear();
                     thisDataRow["File_Name"] = thisDataTable;
                 }
@@ -692,7 +686,7 @@ namespace PCS1121
                 this.DataGridViewAttach_FileM.DataSource = this.Attach_FileTable;
             }
 
-            if (!Information.IsNothing(this.EditFile_Name))
+            if (this.EditFile_Name != null)
             {
                 this.EditFile_Name.Rows.Clear();
                 this.DataGridViewAttach_FileD.DataSource = this.EditFile_Name;
@@ -705,10 +699,10 @@ namespace PCS1121
         /// A line with no "=" gives IndexOf -1, so the substring starts at 0 and the whole trimmed
         /// line is used. The file is read with Encoding.Default, the same encoding the writers use.
         /// </summary>
-        private void ReadTO_ORG(object filepath)
+        private void ReadTO_ORG(string filepath)
         {
             string AFTO_ORG;
-            string[] filelines = File.ReadAllLines(Conversions.ToString(filepath), Encoding.Default);
+            string[] filelines = File.ReadAllLines(filepath, Encoding.Default);
             foreach (var aLine in filelines)
             {
                 if (aLine.IndexOf("TO_ORG") > -1)
@@ -723,12 +717,9 @@ namespace PCS1121
                         {
                             this.ComboBoxTO_ORG.SelectedValue = AFTO_ORG;
                         }
-                        catch (Exception ex)
+                        catch (Exception)
                         {
-                            ProjectData.SetProjectError(ex);
-                            Exception err = ex;
                             this.ComboBoxTO_ORG.SelectedIndex = -1;
-                            ProjectData.ClearProjectError();
                         }
                     }
 
@@ -741,25 +732,22 @@ namespace PCS1121
         /// Appends one "TO_ORG=" line to the file that already exists. When nothing is selected,
         /// SelectedValue converts to "", so the line is written as just "TO_ORG=".
         /// </summary>
-        private void WriteTO_ORG(object filepath)
+        private void WriteTO_ORG(string filepath)
         {
             string myTO_ORG = "";
             try
             {
                 myTO_ORG = Conversions.ToString(this.ComboBoxTO_ORG.SelectedValue);
             }
-            catch (Exception ex)
+            catch (Exception)
             {
-                ProjectData.SetProjectError(ex);
-                Exception err = ex;
-                ProjectData.ClearProjectError();
             }
 
             // The whole file is read and written back only to add one line, so the file must exist
             // before this runs.
-            var InputText = new StringBuilder(File.ReadAllText(Conversions.ToString(filepath), Encoding.Default));
+            var InputText = new StringBuilder(File.ReadAllText(filepath, Encoding.Default));
             InputText.AppendLine("TO_ORG=" + myTO_ORG);
-            File.WriteAllText(Conversions.ToString(filepath), InputText.ToString(), Encoding.Default);
+            File.WriteAllText(filepath, InputText.ToString(), Encoding.Default);
         }
     }
 }

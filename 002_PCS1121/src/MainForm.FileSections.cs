@@ -20,31 +20,31 @@ namespace PCS1121
 {
     public partial class MainForm : Form
     {
-        private void ReadAPPLY_KIND(object filepath)
+        private void ReadAPPLY_KIND(string filepath)
         {
             var rtnval = new StringBuilder(1024);
             // A missing KIND key comes back as the empty default, which is then treated as kind
             // "1" so the section filters below always have a value to compare against.
-            var temp_int = INIFileHelper.GetPrivateProfileString("APPLY_KIND", "KIND", "", rtnval, 1024, Convert.ToString(filepath));
+            var temp_int = INIFileHelper.GetPrivateProfileString("APPLY_KIND", "KIND", "", rtnval, 1024, filepath);
             strAPPLY_KIND = rtnval.ToString();
             if (strAPPLY_KIND == "")
                 strAPPLY_KIND = "1";
-            temp_int = INIFileHelper.GetPrivateProfileString("APPLY_KIND", "APPLY_NO", "", rtnval, 1024, Convert.ToString(filepath));
+            temp_int = INIFileHelper.GetPrivateProfileString("APPLY_KIND", "APPLY_NO", "", rtnval, 1024, filepath);
             TextBoxAPPLY_NO.Text = rtnval.ToString();
-            temp_int = INIFileHelper.GetPrivateProfileString("APPLY_KIND", "FACTURE_CODE", "", rtnval, 1024, Convert.ToString(filepath));
+            temp_int = INIFileHelper.GetPrivateProfileString("APPLY_KIND", "FACTURE_CODE", "", rtnval, 1024, filepath);
             TextBoxFACTVRE_CODE.Text = rtnval.ToString();
         }
 
-        private void WriteAPPLY_KIND(object filepath)
+        private void WriteAPPLY_KIND(string filepath)
         {
             // The version key is rewritten on every save, whatever the file held before.
-            long retVal = INIFileHelper.WritePrivateProfileString("Version", "Ver", "1.0.0", Convert.ToString(filepath));
+            long retVal = INIFileHelper.WritePrivateProfileString("Version", "Ver", "1.0.0", filepath);
             //分辨该条式样书为何种类型
-            retVal = INIFileHelper.WritePrivateProfileString("APPLY_KIND", "KIND", strAPPLY_KIND, Convert.ToString(filepath));
+            retVal = INIFileHelper.WritePrivateProfileString("APPLY_KIND", "KIND", strAPPLY_KIND, filepath);
             // The key is spelt FACTURE_CODE in the file, so renaming it would stop older files
             // from loading this field.
-            retVal = INIFileHelper.WritePrivateProfileString("APPLY_KIND", "FACTURE_CODE", TextBoxFACTVRE_CODE.Text.Trim(), Convert.ToString(filepath));
-            retVal = INIFileHelper.WritePrivateProfileString("APPLY_KIND", "APPLY_NO", TextBoxAPPLY_NO.Text.Trim(), Convert.ToString(filepath));
+            retVal = INIFileHelper.WritePrivateProfileString("APPLY_KIND", "FACTURE_CODE", TextBoxFACTVRE_CODE.Text.Trim(), filepath);
+            retVal = INIFileHelper.WritePrivateProfileString("APPLY_KIND", "APPLY_NO", TextBoxAPPLY_NO.Text.Trim(), filepath);
         }
 
         private void ReadAPPLY_DATA(string filepath)
@@ -135,7 +135,7 @@ namespace PCS1121
                 // Numbered keys start at 1, to match the idx counter in WriteFACTORY_DATA. For
                 // example, a count of 2 reads FACTORY_U1 to FACTORY_M1 and then FACTORY_U2 to
                 // FACTORY_M2.
-                for (int i = 1, loopTo = factory_count; i <= loopTo; i++)
+                for (int i = 1; i <= factory_count; i++)
                 {
                     DataRow new_row = myFACTORY_DATA.FACTORY_DATATable.NewRow();
                     // Each load creates a new UNID for the row, because the UNID is not stored in
@@ -189,18 +189,18 @@ namespace PCS1121
                 {
                     // The write order of the keys differs from the read order; only the key names
                     // have to match.
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_U" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_U"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_N" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_N"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_E" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_E"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_A" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_A"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_P" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_P"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_R" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_R"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_O" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_O"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_L" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_L"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_C" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_C"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_D" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_D"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_S" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_S"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_M" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["FACTORY_M"])), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_U" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_U"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_N" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_N"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_E" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_E"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_A" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_A"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_P" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_P"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_R" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_R"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_O" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_O"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_L" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_L"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_C" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_C"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_D" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_D"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_S" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_S"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("FACTORY_DATA", "FACTORY_M" + idx.ToString(), INIFileHelper.GetString(row["FACTORY_M"]), filepath);
                     idx = idx + 1;
                 }
             }
@@ -224,13 +224,13 @@ namespace PCS1121
             string myModule = rtnval.ToString();
             // Only an exact "1" to "7" checks a button. An empty or unknown MODULE value leaves
             // all seven unchecked.
-            RadioButtonModule1.Checked = Conversions.ToBoolean(Interaction.IIf(myModule.Equals("1"), true, false));
-            RadioButtonModule2.Checked = Conversions.ToBoolean(Interaction.IIf(myModule.Equals("2"), true, false));
-            RadioButtonModule3.Checked = Conversions.ToBoolean(Interaction.IIf(myModule.Equals("3"), true, false));
-            RadioButtonModule4.Checked = Conversions.ToBoolean(Interaction.IIf(myModule.Equals("4"), true, false));
-            RadioButtonModule5.Checked = Conversions.ToBoolean(Interaction.IIf(myModule.Equals("5"), true, false));
-            RadioButtonModule6.Checked = Conversions.ToBoolean(Interaction.IIf(myModule.Equals("6"), true, false));
-            RadioButtonModule7.Checked = Conversions.ToBoolean(Interaction.IIf(myModule.Equals("7"), true, false));
+            RadioButtonModule1.Checked = myModule.Equals("1");
+            RadioButtonModule2.Checked = myModule.Equals("2");
+            RadioButtonModule3.Checked = myModule.Equals("3");
+            RadioButtonModule4.Checked = myModule.Equals("4");
+            RadioButtonModule5.Checked = myModule.Equals("5");
+            RadioButtonModule6.Checked = myModule.Equals("6");
+            RadioButtonModule7.Checked = myModule.Equals("7");
             // These checks only ever set the group box visible and PrintModule true. When no
             // module is stored, both keep whatever state they had before this load.
             if (RadioButtonModule1.Checked)
@@ -318,7 +318,7 @@ namespace PCS1121
             myPRODUCT_DATA.thisCCC_CODE.CCC_CodeTable.Clear();
             if (ccc_count > 0)
             {
-                for (int i = 1, loopTo = ccc_count; i <= loopTo; i++)
+                for (int i = 1; i <= ccc_count; i++)
                 {
                     DataRow new_row = myPRODUCT_DATA.thisCCC_CODE.CCC_CodeTable.NewRow();
                     new_row["CCC_Code_UNID"] = Guid.NewGuid().ToString();
@@ -347,10 +347,10 @@ namespace PCS1121
                 idx = 1;
                 foreach (DataRow row in myPRODUCT_DATA.thisCCC_CODE.CCC_CodeTable.Rows)
                 {
-                    retVal = INIFileHelper.WritePrivateProfileString("CCC_CODE", "CCC_CODE" + idx.ToString(), removeCccCodeFormatString(Conversions.ToString(INIFileHelper.GetString(row["CCC_CODE"]))), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("CCC_CODE", "CCC_CODE" + idx.ToString(), removeCccCodeFormatString(INIFileHelper.GetString(row["CCC_CODE"])), filepath);
                     // A null PROD_KIND cell is written as an empty string, so on reading it back
                     // it becomes "" rather than DBNull.
-                    string prodKind = Conversions.ToString(Interaction.IIf(DBNull.Value.Equals(row["PROD_KIND"]), "", INIFileHelper.GetString(row["PROD_Kind"])));
+                    string prodKind = DBNull.Value.Equals(row["PROD_KIND"]) ? "" : INIFileHelper.GetString(row["PROD_Kind"]);
                     retVal = INIFileHelper.WritePrivateProfileString("CCC_CODE", "PROD_KIND" + idx.ToString(), prodKind, filepath);
                     idx = idx + 1;
                 }
@@ -374,7 +374,7 @@ namespace PCS1121
             myPRODUCT_DATA.thisSERIAL_DATA.SERIAL_DATATable.Clear();
             if (serial_count > 0)
             {
-                for (int i = 1, loopTo = serial_count; i <= loopTo; i++)
+                for (int i = 1; i <= serial_count; i++)
                 {
                     DataRow new_row = myPRODUCT_DATA.thisSERIAL_DATA.SERIAL_DATATable.NewRow();
                     new_row["SERIAL_UNID"] = Guid.NewGuid().ToString();
@@ -401,7 +401,7 @@ namespace PCS1121
                 idx = 1;
                 foreach (DataRow row in myPRODUCT_DATA.thisSERIAL_DATA.SERIAL_DATATable.Rows)
                 {
-                    retVal = INIFileHelper.WritePrivateProfileString("SERIAL_DATA", "SERIAL_S" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["SERIAL_S"])), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("SERIAL_DATA", "SERIAL_S" + idx.ToString(), INIFileHelper.GetString(row["SERIAL_S"]), filepath);
                     idx = idx + 1;
                 }
             }
@@ -422,7 +422,7 @@ namespace PCS1121
             myPRODUCT_DATA.thisREPORT_DATA.REPORT_DATATable.Clear();
             if (report_count > 0)
             {
-                for (int i = 1, loopTo = report_count; i <= loopTo; i++)
+                for (int i = 1; i <= report_count; i++)
                 {
                     DataRow new_row = myPRODUCT_DATA.thisREPORT_DATA.REPORT_DATATable.NewRow();
                     new_row["REPORT_UNID"] = Guid.NewGuid().ToString();
@@ -452,8 +452,8 @@ namespace PCS1121
                 idx = 1;
                 foreach (DataRow row in myPRODUCT_DATA.thisREPORT_DATA.REPORT_DATATable.Rows)
                 {
-                    retVal = INIFileHelper.WritePrivateProfileString("REPORT_DATA", "REPORT_L" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["REPORT_L"])), filepath);
-                    retVal = INIFileHelper.WritePrivateProfileString("REPORT_DATA", "REPORT_R" + idx.ToString(), Conversions.ToString(INIFileHelper.GetString(row["REPORT_R"])), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("REPORT_DATA", "REPORT_L" + idx.ToString(), INIFileHelper.GetString(row["REPORT_L"]), filepath);
+                    retVal = INIFileHelper.WritePrivateProfileString("REPORT_DATA", "REPORT_R" + idx.ToString(), INIFileHelper.GetString(row["REPORT_R"]), filepath);
                     idx = idx + 1;
                 }
             }
@@ -474,7 +474,7 @@ namespace PCS1121
             myPRODUCT_DATA.thisCERT_DATA.CERT_DATATable.Clear();
             if (cert_count > 0)
             {
-                for (int i = 1, loopTo = cert_count; i <= loopTo; i++)
+                for (int i = 1; i <= cert_count; i++)
                 {
                     DataRow new_row = myPRODUCT_DATA.thisCERT_DATA.CERT_DATATable.NewRow();
                     // As in the other tables, the UNID is generated on load rather than read from

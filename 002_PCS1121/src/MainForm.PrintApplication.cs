@@ -93,7 +93,7 @@ namespace PCS1121
                 if (ComboBoxTO_ORG.SelectedIndex != -1)
                 {
                     FormLetter = FormLetter.Replace("#TO_ORGCName#", ModuleCommon.INIFileHelper.GetCharCodes(ComboBoxTO_ORG.SelectedValue));
-                    var ENAME = Normal_Code.ScalarQueryENAME("01", Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("%", ComboBoxTO_ORG.SelectedValue), "%")));
+                    var ENAME = Normal_Code.ScalarQueryENAME("01", "%" + ComboBoxTO_ORG.SelectedValue + "%");
                     ENAME = ModuleCommon.INIFileHelper.GetCharCodes(ENAME);
                     FormLetter = FormLetter.Replace("#TO_ORGEName#", ENAME);
                 }
@@ -128,7 +128,6 @@ namespace PCS1121
                 else if (myFACTORY_DATA.FACTORY_DATATable.Rows.Count > 1)
                 {
                     FACTORY_DATAShowTable = true;
-                    int IndexOfFACTORY_N = FormLetter.ToString().IndexOf("#FACTORY_DATA_FACTORY_N#");
                     FormLetter = FormLetter.Replace("#FACTORY_DATA_FACTORY_I#", ModuleCommon.INIFileHelper.GetCharCodes("如附件"));
                     FormLetter = FormLetter.Replace("#FACTORY_DATA_FACTORY_N#", ModuleCommon.INIFileHelper.GetCharCodes("如附件"));
                     FormLetter = FormLetter.Replace("#FACTORY_DATA_FACTORY_A#", ModuleCommon.INIFileHelper.GetCharCodes("如附件"));
@@ -394,7 +393,6 @@ namespace PCS1121
                     var PROD_KINDSectionTemplet = new System.Text.StringBuilder(global::PCS1121.My.Resources.Resources.PROD_KINDSection);
                     var FinalProd_KindTable = new System.Text.StringBuilder();
                     var OldProd_KindRow = PROD_KINDSectionTemplet.ToString().Substring(PROD_KINDSectionTemplet.ToString().IndexOf("##Rows##"), PROD_KINDSectionTemplet.ToString().LastIndexOf("##Rows##") + "##Rows##".Length - PROD_KINDSectionTemplet.ToString().IndexOf("##Rows##"));
-                    int i = 1;
                     foreach (System.Data.DataRow row in myPRODUCT_DATA.thisPROD_KIND.PROD_KINDTable.Rows)
                     {
                         var NewProd_KindRow = new System.Text.StringBuilder();

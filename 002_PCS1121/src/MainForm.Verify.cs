@@ -381,13 +381,13 @@ namespace PCS1121
             // Only the first character is upper-cased, so a lower-case leading letter is accepted.
             string s = Strings.UCase(Strings.Left(strIdno, 1));
             // headword position
-            byte intHeadwordPos = checked((byte)Strings.InStr(strHeadword, s, CompareMethod.Binary));
+            byte intHeadwordPos = (byte)Strings.InStr(strHeadword, s, CompareMethod.Binary);
             //不是有效的身分證字號
             if ((intHeadwordPos == 0))
             {
                 // The first character must be a letter from A to Z, and its 1-based position in
                 // strHeadword is used as the table index below. A position of at most 26 always
-                // fits the checked byte cast.
+                // fits the byte.
                 return false;
             }
             // An empty value is rejected here. A value longer than 10 passes, and the characters
@@ -409,8 +409,8 @@ namespace PCS1121
                 }
             }
             // The second character may only be 1 or 2.
-            if ((!((Operators.CompareString(Strings.Mid(strIdno, 2, 1), "1", false) == 0)
-                        || (Operators.CompareString(Strings.Mid(strIdno, 2, 1), "2", false) == 0))))
+            if ((!((Strings.Mid(strIdno, 2, 1) == "1")
+                        || (Strings.Mid(strIdno, 2, 1) == "2"))))
             {
                 return false;
             }
