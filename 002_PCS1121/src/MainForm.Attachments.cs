@@ -4,7 +4,6 @@ using System;
 using System.Data;
 using System.Diagnostics;
 using System.Drawing;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 
 namespace PCS1121
@@ -207,12 +206,12 @@ namespace PCS1121
 				}
 				catch (Exception)
 				{
-					outDate = DateAndTime.Now;
+					outDate = DateTime.Now;
 				}
 			}
 			else
 			{
-				outDate = DateAndTime.Now;
+				outDate = DateTime.Now;
 			}
 			return outDate;
 		}

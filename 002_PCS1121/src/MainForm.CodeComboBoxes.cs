@@ -1,11 +1,8 @@
 using System;
 using System.Data;
 using System.Drawing;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
-using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
-using PCS1121;
 
 namespace PCS1121
 {
@@ -15,25 +12,24 @@ namespace PCS1121
 		{
 			if (!strAPPLY_KIND.Equals("10"))
 				return;
-			long lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_APPLYNO", TextBoxAGENT_SALEAgent_ApplyNo.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_COMPANYID", TextBoxAGENT_SALEAgent_CompanyID.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFMANAGER", TextBoxAGENT_SALEAgent_NameOfManager.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFCONTACT", TextBoxAGENT_SALEAgent_NameOfContact.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMECHINESE", TextBoxAGENT_SALEAgent_NameChinese.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_ADDRESSCHINESE", TextBoxAGENT_SALEAgent_AddressChinese.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_TELOFCONTACT", TextBoxAGENT_SALEAgent_TelOfContact.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_EMAIL", TextBoxAGENT_SALEAgent_Email.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_DATE", MaskedTextBoxAGENT_SALEAgent_Date.Text, filepath);
-			lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_PRODUCTNAME", TextBoxAGENT_SALEAgent_ProductName.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_APPLYNO", TextBoxAGENT_SALEAgent_ApplyNo.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_COMPANYID", TextBoxAGENT_SALEAgent_CompanyID.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFMANAGER", TextBoxAGENT_SALEAgent_NameOfManager.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMEOFCONTACT", TextBoxAGENT_SALEAgent_NameOfContact.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_NAMECHINESE", TextBoxAGENT_SALEAgent_NameChinese.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_ADDRESSCHINESE", TextBoxAGENT_SALEAgent_AddressChinese.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_TELOFCONTACT", TextBoxAGENT_SALEAgent_TelOfContact.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_EMAIL", TextBoxAGENT_SALEAgent_Email.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_DATE", MaskedTextBoxAGENT_SALEAgent_Date.Text, filepath);
+			INIFileHelper.WritePrivateProfileString("AGENT_SALE", "AGENT_PRODUCTNAME", TextBoxAGENT_SALEAgent_ProductName.Text, filepath);
 		}
 
 		private void ReadAGENT_SERIAL(string filepath)
 		{
 			if (!strAPPLY_KIND.Equals("10"))
 				return;
-			int intResult = 0;
 			System.Text.StringBuilder stringValue = new System.Text.StringBuilder(1024);
-			intResult = INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", "", stringValue, 1024, filepath);
+			INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", "", stringValue, 1024, filepath);
 			//針對中間有空行導致的問題做修改
 			int intRowCount = 0;
 			int.TryParse(stringValue.ToString(), out intRowCount);
@@ -44,7 +40,7 @@ namespace PCS1121
 				{
 					DataRow drAGENT_SERIAL = myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.NewRow();
 					drAGENT_SERIAL["AGENT_UNID"] = Guid.NewGuid().ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + intRow.ToString(), "", stringValue, 1024, filepath);
+					INIFileHelper.GetPrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drAGENT_SERIAL["AGENT_SERIAL"] = stringValue.ToString();
 					myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Add(drAGENT_SERIAL);
 				}
@@ -55,15 +51,14 @@ namespace PCS1121
 		{
 			if (!strAPPLY_KIND.Equals("10"))
 				return;
-			long lpStatus;
 			int iRow;
 			if (myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Count > 0)
 			{
-				lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Count.ToString(), filepath);
+				INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_COUNT", myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows.Count.ToString(), filepath);
 				iRow = 1;
 				foreach (DataRow row in myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows)
 				{
-					lpStatus = INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + iRow.ToString(), INIFileHelper.GetString(row["AGENT_SERIAL"]), filepath);
+					INIFileHelper.WritePrivateProfileString("AGENT_SERIAL", "AGENT_SERIAL" + iRow.ToString(), INIFileHelper.GetString(row["AGENT_SERIAL"]), filepath);
 					iRow++;
 				}
 			}
@@ -71,9 +66,8 @@ namespace PCS1121
 
 		private void ReadAttach_File(string filepath)
 		{
-			int intResult;
 			System.Text.StringBuilder stringValue = new System.Text.StringBuilder(1024);
-			intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_COUNT", "", stringValue, 1024, filepath);
+			INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_COUNT", "", stringValue, 1024, filepath);
 			//針對中間有空行導致的問題做修改
 			int intRowCount = 0;
 			int.TryParse(stringValue.ToString(), out intRowCount);
@@ -84,11 +78,11 @@ namespace PCS1121
 				{
 					DataRow drATTACH_FILE = myAttach_File.Attach_FileTable.NewRow();
 					drATTACH_FILE["ATTACH_FILE_UNID"] = Guid.NewGuid().ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_TYPE" + intRow.ToString(), "", stringValue, 1024, filepath);
+					INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_TYPE" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drATTACH_FILE["DOC_TYPE"] = stringValue.ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_KIND" + intRow.ToString(), "", stringValue, 1024, filepath);
+					INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "DOC_KIND" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drATTACH_FILE["DOC_KIND"] = stringValue.ToString();
-					intResult = INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_NAME" + intRow.ToString(), "", stringValue, 1024, filepath);
+					INIFileHelper.GetPrivateProfileString("ATTACH_FILE", "FILE_NAME" + intRow.ToString(), "", stringValue, 1024, filepath);
 					drATTACH_FILE["FILE_NAME"] = stringValue.ToString();
 					myAttach_File.Attach_FileTable.Rows.Add(drATTACH_FILE);
 				}
@@ -120,7 +114,6 @@ namespace PCS1121
 		private void WriteAttach_File(string filepath)
 		{
 			int iFile = 0;
-			long intResult;
 			if (Attach_FileTable.Rows.Count > 0)
 			{
 				foreach (DataRow row in Attach_FileTable.Rows)
@@ -128,16 +121,16 @@ namespace PCS1121
 					DataTable dtFILE_NAME = (DataTable)row["File_Name"];
 					iFile = iFile + dtFILE_NAME.Rows.Count;
 				}
-				intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_COUNT", iFile.ToString(), filepath);
+				INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_COUNT", iFile.ToString(), filepath);
 				int iRow = 1;
 				foreach (DataRow row in Attach_FileTable.Rows)
 				{
 					DataTable dtFILE_NAME = (DataTable)row["File_Name"];
 					foreach (DataRow row1 in dtFILE_NAME.Rows)
 					{
-						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_TYPE" + iRow.ToString(), INIFileHelper.GetString(row["DOC_TYPE"]), filepath);
-						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_KIND" + iRow.ToString(), INIFileHelper.GetString(row["DOC_KIND"]), filepath);
-						intResult = INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_NAME" + iRow.ToString(), INIFileHelper.GetString(row1["File_Name"]), filepath);
+						INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_TYPE" + iRow.ToString(), INIFileHelper.GetString(row["DOC_TYPE"]), filepath);
+						INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "DOC_KIND" + iRow.ToString(), INIFileHelper.GetString(row["DOC_KIND"]), filepath);
+						INIFileHelper.WritePrivateProfileString("ATTACH_FILE", "FILE_NAME" + iRow.ToString(), INIFileHelper.GetString(row1["File_Name"]), filepath);
 						iRow++;
 					}
 				}

@@ -2,7 +2,6 @@ namespace PCS1121
 {
     using Microsoft.VisualBasic;
     using Microsoft.VisualBasic.CompilerServices;
-    using PCS1121.ModuleDATA;
     using System;
     using System.Diagnostics;
     using System.Drawing;
@@ -424,20 +423,20 @@ namespace PCS1121
 
                     if (System.Text.Encoding.Default.GetBytes(word).Length >= Line_num)
                     {
-                        rst = rst.Insert(1 * (j1 + (chg * 4)), "<br>");  //斷行(插入換行)
+                        rst = rst.Insert(j1 + (chg * 4), "<br>");  //斷行(插入換行)
                         chg = chg + 1;  //換行次數增加
                         start = 1 + j1;  //換行位置
                     }
                 }
 
                 int max;
-                max = System.Convert.ToInt32(values[i1].Length);
+                max = values[i1].Length;
                 for (j1 = 49; j1 <= max; j1++)
                 {
                     word = Strings.Mid(values[i1], start, j1 - start + 1);
                     if (System.Text.Encoding.Default.GetBytes(word).Length >= Line_num)
                     {
-                        rst = rst.Insert(1 * (j1 + (chg * 4)), "<br>");  //斷行(插入換行)
+                        rst = rst.Insert(j1 + (chg * 4), "<br>");  //斷行(插入換行)
                         chg = chg + 1;  //換行次數增加
                         start = j1 + 1; //換行位置
                     }

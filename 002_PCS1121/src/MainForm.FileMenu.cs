@@ -1,13 +1,9 @@
 using Microsoft.VisualBasic.CompilerServices;
 using System;
-using System.Collections.Generic;
 using System.Data;
 using System.IO;
-using System.Linq;
-using System.Runtime.CompilerServices;
 using System.Text;
 using System.Windows.Forms;
-using Microsoft.VisualBasic;
 namespace PCS1121
 {
     public partial class MainForm : Form

@@ -2,13 +2,7 @@ using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Data;
-using System.Linq;
 using System.Windows.Forms;
-
-using PCS1121.ModuleDATA;
-using PCS1121;
-
-
 
 namespace PCS1121
 {
