@@ -81,7 +81,7 @@ namespace PCS1121
                 {
                     if (tabPage.Name != "TabPageAPPLY_KIND")
                     {
-                        // Kind 4 shows the design data page in place of the postpone page.
+                        // Kind 4 shows the licensee data page in place of the postpone page.
                         if (tabPage.Name == "TabPageAPPLY_NO" | tabPage.Name == "TabPageDESIGED_DATA")
                         {
                             MainTabControl.TabPages.Add(tabPage);
@@ -148,7 +148,7 @@ namespace PCS1121
                 // Kinds 5 and 10 re-enable GroupBoxkind2; the other handlers here leave its state
                 // unchanged.
                 GroupBoxkind2.Enabled = true;
-                // The module group is visible only for kinds 3 and 4.
+                // Of the kinds in this part, the module group is visible only for kinds 3 and 4.
                 GroupBoxModule.Visible = false;
                 PrintModule = false;
                 BindDataGridViewAttach_File();

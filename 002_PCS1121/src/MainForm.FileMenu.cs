@@ -210,8 +210,8 @@ namespace PCS1121
 
         private void ButtonAgent_SerialDoAdd_Click(object sender, EventArgs e)
         {
-            // The duplicate check compares with Option Compare Binary (false), so it is
-            // case-sensitive and does not trim. "ab" and "AB" are both accepted.
+            // The duplicate check compares the text as it is, so it is case-sensitive and
+            // does not trim. "ab" and "AB" are both accepted.
             foreach (DataRow thisrow in this.myAGENT_SALE.thisAGENT_SERIAL.AGENT_SERIAL_DATATable.Rows)
             {
                 if (Convert.ToString(thisrow["Agent_Serial"]) == TextBoxAgent_Serial.Text)
