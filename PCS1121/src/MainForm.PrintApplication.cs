@@ -1,5 +1,3 @@
-using Microsoft.VisualBasic.CompilerServices;
-
 namespace PCS1121
 {
     [global::Microsoft.VisualBasic.CompilerServices.DesignerGenerated()]
