@@ -294,7 +294,7 @@ namespace PCS1121
 				}
 				catch (Exception)
 				{
-					ComboBoxPROD_Kind2.DataSource = null;
+					ComboBoxPROD_Kind2.DataSource = ((DataTable)ComboBoxPROD_Kind2.DataSource)?.Clone();
 				}
 			}
 		}

@@ -103,9 +103,10 @@ namespace PCS1121.Tests
                 Filling.ChooseKind(form, 8);
                 Assert.Equal(new[] { "產品類別必填" }, Ui.Answer(() => Ui.Click(form.ButtonPRODUCT_DATA_PROD_KINDDoAdd)));
                 form.ComboBoxPROD_Kind.SelectedValue = "03";
-                Assert.Equal(new[] { "電冰箱", "洗衣機", "電風扇" }, ((System.Data.DataTable)form.ComboBoxPROD_Kind2.DataSource).Rows.Cast<System.Data.DataRow>().Select(r => r["prod_Name"]).ToArray());
+                Assert.Equal(new[] { "電冰箱", "洗衣機", "電風扇" }, form.ComboBoxPROD_Kind2.Items.Cast<object>().Select(form.ComboBoxPROD_Kind2.GetItemText));
                 Ui.Click(form.ButtonPRODUCT_DATA_PROD_KINDDoAdd);
                 form.TextBoxPROD_Kind.Text = "01";
+                Assert.Equal(new[] { "個人電腦", "印表機", "顯示器" }, form.ComboBoxPROD_Kind2.Items.Cast<object>().Select(form.ComboBoxPROD_Kind2.GetItemText));
                 Ui.Click(form.ButtonPRODUCT_DATA_PROD_KINDDoAdd);
                 Ui.ClickRow(form.DataGridViewPROD_KIND, 0);
                 Assert.Equal("03", form.ComboBoxPROD_Kind.SelectedValue);
